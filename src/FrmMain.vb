@@ -70,7 +70,7 @@ Public Class FrmMain
     End Sub
 
 
-    Private Sub Button6_Click(sender As Object, e As EventArgs)
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles BtnInvoices.Click
         FrmLogin.Show()
         Close()
     End Sub

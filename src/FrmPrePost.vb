@@ -1,6 +1,6 @@
 Public Class FrmPrePost
     Private totalAmount As Decimal
-    Private currentConfig As PrePostConfig
+    Private currentConfig As PrePostPaymentRuleModel
 
     Public Sub SetTotalAmount(amount As Decimal)
         totalAmount = amount
@@ -8,7 +8,7 @@ Public Class FrmPrePost
         LblTotalAmount.Text = amount.ToString("QAR #,##0.00")
     End Sub
 
-    Public Sub SetCurrentConfig(config As PrePostConfig)
+    Public Sub SetCurrentConfig(config As PrePostPaymentRuleModel)
         currentConfig = config
 
         ' Load existing config into textboxes
@@ -16,8 +16,8 @@ Public Class FrmPrePost
         TxtPostPayment.Text = config.PostPaidAmount.ToString("F2")
     End Sub
 
-    Public Function GetConfig() As PrePostConfig
-        Dim config As New PrePostConfig
+    Public Function GetConfig() As PrePostPaymentRuleModel
+        Dim config As New PrePostPaymentRuleModel
 
         ' Text that does not parse yields 0 rather than an error.
         Decimal.TryParse(TxtPrePayment.Text, config.PrePaidAmount)

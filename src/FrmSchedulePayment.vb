@@ -1,7 +1,7 @@
 Public Class FrmSchedulePayment
     Private totalAmount As Decimal
     Private scheduleTable As DataTable
-    Private currentSchedule As List(Of ScheduleItem)
+    Private currentSchedule As List(Of SchedulePaymentRuleModel)
 
     ' Date time picker UI control
     Private datePicker As DateTimePicker
@@ -15,22 +15,22 @@ Public Class FrmSchedulePayment
         LblTotalAmount.Text = amount.ToString("QAR #,##0.00")
     End Sub
 
-    Public Sub SetCurrentSchedule(schedule As List(Of ScheduleItem))
+    Public Sub SetCurrentSchedule(schedule As List(Of SchedulePaymentRuleModel))
         ' Nothing becomes an empty list. This must be called before the form loads, since
         ' LoadCurrentSchedule loops over currentSchedule.
-        currentSchedule = If(schedule, New List(Of ScheduleItem)())
+        currentSchedule = If(schedule, New List(Of SchedulePaymentRuleModel)())
     End Sub
 
     ''' <summary>
     ''' Only valid after the form has loaded, because scheduleTable is created in
     ''' InitializeDataGrid.
     ''' </summary>
-    Public Function GetSchedule() As List(Of ScheduleItem)
-        Dim schedule As New List(Of ScheduleItem)()
+    Public Function GetSchedule() As List(Of SchedulePaymentRuleModel)
+        Dim schedule As New List(Of SchedulePaymentRuleModel)()
         For Each row As DataRow In scheduleTable.Rows
             ' Rows missing either field are dropped. Rows with a zero amount are still returned.
             If Not IsDBNull(row("PaymentDate")) AndAlso Not IsDBNull(row("Amount")) Then
-                Dim newItem As New ScheduleItem()
+                Dim newItem As New SchedulePaymentRuleModel()
                 ' RuleID counts only kept rows, so gaps close up: with rows 1 and 3 complete and
                 ' row 2 blank, the IDs are 1 and 2.
                 newItem.RuleID = schedule.Count + 1

@@ -1,0 +1,3 @@
+Partial Class FrmContacts
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,2 @@
+Public Class FrmContacts
+End Class

@@ -1,0 +1,3 @@
+Partial Class FrmInvoiceDetails
+    Inherits System.Windows.Forms.Form
+End Class

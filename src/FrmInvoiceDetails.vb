@@ -1,0 +1,4 @@
+Public Class FrmInvoiceDetails
+    Public Sub New(invoiceId As Integer)
+    End Sub
+End Class

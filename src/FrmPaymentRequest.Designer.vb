@@ -1,0 +1,3 @@
+Partial Class FrmPaymentRequest
+    Inherits System.Windows.Forms.Form
+End Class

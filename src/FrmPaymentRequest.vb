@@ -1,0 +1,2 @@
+Public Class FrmPaymentRequest
+End Class

@@ -1,0 +1,3 @@
+Partial Class FrmPaymentRequests
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,2 @@
+Public Class FrmPaymentRequests
+End Class

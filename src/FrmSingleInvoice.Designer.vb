@@ -1,0 +1,3 @@
+Partial Class FrmSingleInvoice
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,2 @@
+Public Class FrmSingleInvoice
+End Class
