@@ -26,11 +26,7 @@ Public Class FrmContactPicker
         ' Apply theme background
         Me.BackColor = Color.FromArgb(46, 51, 73)
         ' Initialize file path
-        Dim appDataPath As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
-        ' The contacts file is read from the roaming AppData folder; a missing file or an empty
-        ' file gives an empty list, not an error.
-        Dim appFolder As String = Path.Combine(appDataPath, "SelmevelExpress")
-        contactsFilePath = Path.Combine(appFolder, "contacts.json")
+        contactsFilePath = ContactsFile()
         ' Load contacts
         LoadContacts()
         ' Setup ListView columns
@@ -46,6 +42,17 @@ Public Class FrmContactPicker
         AddHandler ListView1.SelectedIndexChanged, AddressOf ListView1_SelectedIndexChanged
         AddHandler ListView1.KeyDown, AddressOf ListView1_KeyDown
     End Sub
+
+    ''' <summary>
+    ''' The address book that FrmContacts writes and this picker reads.
+    ''' </summary>
+    Friend Shared Function ContactsFile() As String
+        Dim appDataPath As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
+        ' The contacts file is read from the roaming AppData folder; a missing file or an empty
+        ' file gives an empty list, not an error.
+        Dim appFolder As String = Path.Combine(appDataPath, "SelmevelExpress")
+        Return Path.Combine(appFolder, "contacts.json")
+    End Function
 
     Private Sub LoadContacts()
         Try

@@ -190,3 +190,20 @@ Friend Module Session
                $"""Invoices"":{invoicesJson},""PaymentRequests"":{requestsJson}}}"
     End Function
 End Module
+
+''' <summary>
+''' Gives each test an address book of its own: the application-data folder (XDG_CONFIG_HOME under
+''' Mono) points at a new temporary folder, and the contacts file is written there unless
+''' contactsJson is Nothing. Returns the file's path.
+''' </summary>
+Friend Module AddressBook
+    Public Function Use(Optional contactsJson As String = Nothing) As String
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()))
+        Dim contactsFile = SyvoNia.FrmContactPicker.ContactsFile()
+        If contactsJson IsNot Nothing Then
+            Directory.CreateDirectory(Path.GetDirectoryName(contactsFile))
+            File.WriteAllText(contactsFile, contactsJson)
+        End If
+        Return contactsFile
+    End Function
+End Module
