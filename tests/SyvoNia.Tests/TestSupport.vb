@@ -1,8 +1,9 @@
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 Imports System.IO
 Imports System.Reflection
 Imports System.Threading
+
+' The tests share one UI thread, the program's default forms and its config: one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
 ''' The one STA thread, with its own message loop, on which the tests drive the program's forms.
