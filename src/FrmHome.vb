@@ -440,6 +440,7 @@ Public Class FrmHome
                 Else
                     url = $"{config.BaseURL}PaymentRequest.aspx?id={transaction.ReferenceID.ToString()}"
                 End If
+                Process.Start(url)
             End If
 
         Catch ex As Exception
