@@ -497,4 +497,12 @@ Public Class FrmHome
         End Try
     End Sub
     Private Delegate Sub UpdateErrorDelegate(errorMessage As String)
+    ''' <summary>
+    ''' The two timers are not in components, so they are stopped here; otherwise they keep
+    ''' loading for a form that is gone.
+    ''' </summary>
+    Private Sub FrmHome_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        loadStatisticsTimer.Dispose()
+        transactionRefreshTimer.Dispose()
+    End Sub
 End Class
