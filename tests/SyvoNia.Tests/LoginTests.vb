@@ -6,15 +6,21 @@ Public Class LoginTests
     <Fact>
     Public Sub SignInWithTheSeedAccountOpensTheDashboard()
         SignIn()
-        Ui.WaitFor(Function() Forms.FrmHome.LblWelcomeTitle.Text = "Welcome back, Admin!")
+        Ui.WaitFor(Function() Forms.FrmHome.LblTotalInvoicesValue.Text = "0" AndAlso
+                       Forms.FrmHome.FlowLayoutPanel1.Controls.OfType(Of SyvoNia.UChomeItem)().Any(Function(i) i.LblTitle.Text = "No Recent Activity"))
+        Assert.Equal("Welcome back, Admin!", Ui.Run(Function() Forms.FrmHome.LblWelcomeTitle.Text))
         Assert.False(Ui.Run(Function() Forms.FrmLogin.Visible))
     End Sub
 
     <Fact>
-    Public Sub AWrongPasswordIsRefusedAndTheWindowStays()
+    Public Sub AnEmptyFieldOrAWrongPasswordIsRefusedAndTheWindowStays()
         Ui.Run(Sub()
                    Forms.FrmLogin.Show()
                    Forms.FrmLogin.TxtUserName.Text = "admin"
+                   Forms.FrmLogin.BtnSignIn.PerformClick()
+               End Sub)
+        Assert.Equal("Please enter your user name and password.", Ui.Run(Function() Forms.FrmLogin.LblMessage.Text))
+        Ui.Run(Sub()
                    Forms.FrmLogin.TxtPassword.Text = "wrong"
                    Forms.FrmLogin.BtnSignIn.PerformClick()
                End Sub)

@@ -1,0 +1,48 @@
+Public Class MainWindowTests
+    Implements IDisposable
+
+    Private ReadOnly server As New StubServer()
+
+    <Fact>
+    Public Sub EachSidebarButtonShowsItsScreenInThePanel()
+        AddressBook.Use()
+        SignIn()
+        Dim shown = Ui.Run(Function()
+                               Dim main = Forms.FrmMain
+                               Dim screens As New List(Of String)
+                               For Each button In {main.BtnSingleInvoice, main.BtnPaymentRequest, main.BtnPaymentRequestReport, main.BtnContacts, main.BtnInvoiceReport, main.BtnDashBoard}
+                                   button.PerformClick()
+                                   Dim screen = DirectCast(main.PnlForms.Controls.Cast(Of Control)().Single(), Form)
+                                   Assert.True(Not screen.TopLevel AndAlso screen.Visible AndAlso screen.Dock = DockStyle.Fill AndAlso screen.FormBorderStyle = FormBorderStyle.None)
+                                   screens.Add(screen.GetType().Name)
+                               Next
+                               Return screens
+                           End Function)
+        Assert.Equal({"FrmSingleInvoice", "FrmPaymentRequest", "FrmPaymentRequests", "FrmContacts", "FrmInvoices", "FrmHome"}, shown)
+    End Sub
+
+    ''' <summary>
+    ''' Minimize (Button1) is not checked here: under Xvfb no window manager iconifies a window.
+    ''' </summary>
+    <Fact>
+    Public Sub ExitAsksFirst()
+        SignIn()
+        Ui.Post(Sub() Forms.FrmMain.Button8.PerformClick())
+        Assert.Equal("Are you sure you want to exit?", Ui.AnswerMessageBox(DialogResult.No))
+        Assert.True(Ui.Run(Function() Application.OpenForms.OfType(Of SyvoNia.FrmMain)().Any()))
+    End Sub
+
+    <Fact>
+    Public Sub SignOutGoesBackToSignInAndSigningInAgainWorks()
+        SignIn()
+        Ui.Run(Sub() Forms.FrmMain.BtnInvoices.PerformClick())
+        Assert.True(Ui.Run(Function() Forms.FrmLogin.Visible AndAlso Not Application.OpenForms.OfType(Of SyvoNia.FrmMain)().Any()))
+        SignIn()
+        Ui.WaitFor(Function() Forms.FrmHome.LblWelcomeTitle.Text = "Welcome back, Admin!")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.CloseAll()
+        server.Dispose()
+    End Sub
+End Class
