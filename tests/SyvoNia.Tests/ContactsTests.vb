@@ -30,15 +30,6 @@ Public Class ContactsTests
         Return String.Join("|", JsonConvert.DeserializeObject(Of List(Of SyvoNia.Contact))(IO.File.ReadAllText(file)).Select(Function(c) String.Join(",", c.Name, c.Mobile, c.Email, c.Address)))
     End Function
 
-    ''' <summary>
-    ''' Answers the program's message box and waits until it has closed.
-    ''' </summary>
-    Private Shared Function Answer(Optional result As DialogResult = DialogResult.OK) As String
-        Dim text = Ui.AnswerMessageBox(result)
-        Ui.WaitFor(Function() Not Ui.MessageBoxOpen())
-        Return text
-    End Function
-
     <Fact>
     Public Sub AddEditAndDeleteAreSavedAndThePickerShowsWhatIsLeft()
         Dim file = AddressBook.Use()
@@ -61,11 +52,11 @@ Public Class ContactsTests
                End Sub)
         ' No keeps the contact; Yes deletes it.
         Ui.Post(Sub() f.BtnDelete.PerformClick())
-        Assert.Equal("Delete Ann Lee?", Answer(DialogResult.No))
+        Assert.Equal("Delete Ann Lee?", Ui.AnswerMessageBox(DialogResult.No))
         Assert.Equal(3, Ui.Run(Function() f.ListContacts.Items.Count))
         Ui.Run(Sub() f.ListContacts.Items(0).Selected = True)
         Ui.Post(Sub() f.BtnDelete.PerformClick())
-        Answer(DialogResult.Yes)
+        Ui.AnswerMessageBox(DialogResult.Yes)
         Ui.WaitFor(Function() f.ListContacts.Items.Count = 2)
 
         Const left = "Bob Ray,229,,|Cy Dunn,333,cy@x.com,"
@@ -92,14 +83,14 @@ Public Class ContactsTests
         Dim f = OpenContacts()
         Ui.Run(Sub() Fill(f, "", "222", "bob@x.com", ""))
         Ui.Post(Sub() f.BtnAdd.PerformClick())
-        Assert.Equal("Name and Mobile are required.", Answer())
+        Assert.Equal("Name and Mobile are required.", Ui.AnswerMessageBox())
         ' An update that empties the Mobile is refused too.
         Ui.Run(Sub()
                    f.ListContacts.Items(0).Selected = True
                    f.TxtMobile.Text = ""
                End Sub)
         Ui.Post(Sub() f.BtnUpdate.PerformClick())
-        Assert.Equal("Name and Mobile are required.", Answer())
+        Assert.Equal("Name and Mobile are required.", Ui.AnswerMessageBox())
         Assert.Equal("Ann Lee,111,,", Ui.Run(Function() Rows(f.ListContacts)))
         Assert.Equal(json, IO.File.ReadAllText(file))
     End Sub

@@ -77,11 +77,14 @@ Public NotInheritable Class Ui
                     box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
                     Return box IsNot Nothing
                 End Function)
-        Return Run(Function()
-                       Dim text = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
-                       box.DialogResult = answer
-                       Return text
-                   End Function)
+        Dim text = Run(Function()
+                           Dim shown = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+                           box.DialogResult = answer
+                           Return shown
+                       End Function)
+        ' Until it has closed, the box still counts as open and would be answered twice.
+        WaitFor(Function() Not box.Visible)
+        Return text
     End Function
 
     ''' <summary>
