@@ -115,10 +115,11 @@ Public Class FrmSingleInvoice
     ''' Returns why the invoice cannot be sent, or Nothing when it can.
     ''' </summary>
     Private Function MissingInput() As String
-        Dim collect As Decimal = CollectAmount()
+        Dim amount As Decimal, collect As Decimal = CollectAmount()
+        Decimal.TryParse(TxtAmount.Text, amount)
         If String.IsNullOrWhiteSpace(TxtName.Text) Then Return "Please enter the customer's name."
         If String.IsNullOrWhiteSpace(TxtPhone.Text) AndAlso String.IsNullOrWhiteSpace(TxtEmail.Text) Then Return "Please enter the customer's phone or email."
-        If collect <= 0 Then Return "Please enter an amount above 0."
+        If amount <= 0 OrElse collect <= 0 Then Return "Please enter an amount above 0."
         If RadioPrePost.Checked AndAlso (prePostConfig Is Nothing OrElse Math.Abs(prePostConfig.PrePaidAmount + prePostConfig.PostPaidAmount - collect) >= 0.01D) Then
             Return $"Please split the amount to collect ({collect:QAR #,##0.00}) into pre- and post-payment."
         End If

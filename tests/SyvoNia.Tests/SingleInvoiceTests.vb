@@ -97,9 +97,8 @@ Public Class SingleInvoiceTests
         Dim listed = FirstInvoice()
         Assert.Equal({"Alice Martin", "Single", "Pending", "210"}, {listed.Name, listed.InvoiceTypeText, listed.Status, listed.CollectAmount.ToString("0")})
 
-        ' The dashboard's recent activity reloads every 15 s.
         Ui.Run(Sub() Forms.FrmMain.BtnDashBoard.PerformClick())
-        Ui.WaitFor(Function() Forms.FrmHome.FlowLayoutPanel1.Controls.OfType(Of UChomeItem)().Any(Function(i) i.LblTitle.Text = "Invoice to Alice Martin"), 20)
+        Ui.WaitFor(Function() Forms.FrmHome.FlowLayoutPanel1.Controls.OfType(Of UChomeItem)().Any(Function(i) i.LblTitle.Text = "Invoice to Alice Martin"))
     End Sub
 
     <Fact>
