@@ -95,8 +95,8 @@ Public Class DashboardTests
         SyvoNia.config.BaseURL = site & "/"
         Ui.Run(Sub()
                    Dim items = panel.Controls.OfType(Of SyvoNia.UChomeItem)().ToList()
-                   items(2).LblDescription.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(items(2).LblDescription, {EventArgs.Empty})
-                   items(1).GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(items(1), {EventArgs.Empty})
+                   Ui.Raise(items(2).LblDescription, "OnClick", EventArgs.Empty)
+                   Ui.Raise(items(1), "OnClick", EventArgs.Empty)
                End Sub)
         Ui.WaitFor(Function() File.Exists(opened) AndAlso File.ReadAllLines(opened).Length = 2)
         Assert.Equal({"Invoice.aspx?id=2", "PaymentRequest.aspx?id=1"}, File.ReadAllLines(opened).OrderBy(Function(l) l))

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports Newtonsoft.Json
 
 Public Class InvoicesTests
@@ -54,7 +53,7 @@ Public Class InvoicesTests
 
     Private Shared Sub ClickAction(rowIndex As Integer)
         Dim view = Grid()
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(view, {New DataGridViewCellEventArgs(view.Columns("Action").Index, rowIndex)})
+        Ui.Raise(view, "OnCellClick", New DataGridViewCellEventArgs(view.Columns("Action").Index, rowIndex))
     End Sub
 
     <Fact>
@@ -124,8 +123,7 @@ Public Class InvoicesTests
     <Fact>
     Public Sub ExportWritesTheGridToCsv()
         Dim csv = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & ".csv")
-        Ui.Post(Sub() GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).
-                    Invoke(Forms.FrmInvoices.LinkLabel1, {New LinkLabelLinkClickedEventArgs(Forms.FrmInvoices.LinkLabel1.Links(0))}))
+        Ui.Post(Sub() Ui.Raise(Forms.FrmInvoices.LinkLabel1, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Forms.FrmInvoices.LinkLabel1.Links(0))))
         Dim dialog As Form = Nothing
         Ui.WaitFor(Function()
                        dialog = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "DialogForm")

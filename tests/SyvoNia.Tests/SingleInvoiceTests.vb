@@ -48,13 +48,6 @@ Public Class SingleInvoiceTests
     End Function
 
     ''' <summary>
-    ''' Calls a protected method (a key's or a mouse's way in), as the window's message loop would.
-    ''' </summary>
-    Private Shared Sub Raise(target As Control, method As String, arg As Object)
-        target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {arg})
-    End Sub
-
-    ''' <summary>
     ''' Types the schedule's first rows into the grid: date, amount, date, amount, …
     ''' </summary>
     Private Shared Sub SetRows(plan As FrmSchedulePayment, ParamArray cells As Object())
@@ -159,21 +152,21 @@ Public Class SingleInvoiceTests
                    picker.TxtSearch.Text = "nobody"
                    Assert.Equal(0, picker.ListView1.Items.Count)
                    picker.TxtSearch.Text = "bob"
-                   Raise(picker, "ProcessDialogKey", Keys.Enter)
+                   Ui.Raise(picker, "ProcessDialogKey", Keys.Enter)
                End Sub)
         Ui.WaitFor(Function() Forms.FrmSingleInvoice.TxtPhone.Text = "55520002" AndAlso Forms.FrmSingleInvoice.TxtEmail.Text = "bob@example.org")
 
         ' The name typed so far is the picker's first search; Escape closes it and changes nothing.
         picker = Open(Of FrmContactPicker)(Function() Forms.FrmSingleInvoice.BtnPickContact)
         Ui.WaitFor(Function() picker.ListView1.Items.Count = 1)
-        Ui.Run(Sub() Raise(picker, "ProcessDialogKey", Keys.Escape))
+        Ui.Run(Sub() Ui.Raise(picker, "ProcessDialogKey", Keys.Escape))
         Ui.WaitFor(Function() Not picker.Visible)
         Assert.Equal({"Bob Stone", "55520002"}, Ui.Run(Function() {Forms.FrmSingleInvoice.TxtName.Text, Forms.FrmSingleInvoice.TxtPhone.Text}))
 
         Ui.Run(Sub() Forms.FrmSingleInvoice.TxtName.Text = "carol")
         picker = Open(Of FrmContactPicker)(Function() Forms.FrmSingleInvoice.BtnPickContact)
         Ui.WaitFor(Function() picker.ListView1.Items.Count = 1)
-        Ui.Run(Sub() Raise(picker.ListView1, "OnDoubleClick", EventArgs.Empty))
+        Ui.Run(Sub() Ui.Raise(picker.ListView1, "OnDoubleClick", EventArgs.Empty))
         Ui.WaitFor(Function() Forms.FrmSingleInvoice.TxtName.Text = "Carol King" AndAlso Forms.FrmSingleInvoice.TxtPhone.Text = "55530003")
     End Sub
 

@@ -45,6 +45,14 @@ Public NotInheritable Class Ui
     End Sub
 
     ''' <summary>
+    ''' Calls a control's protected method (a key's, a click's way in), as the message loop would.
+    ''' Run it on the UI thread.
+    ''' </summary>
+    Public Shared Sub Raise(target As Control, method As String, arg As Object)
+        target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {arg})
+    End Sub
+
+    ''' <summary>
     ''' Checks the condition on the UI thread until it holds; the message loop runs meanwhile, so
     ''' the program's awaits and Invokes complete.
     ''' </summary>
