@@ -12,20 +12,31 @@ Imports System.Threading
 Public NotInheritable Class Ui
     Private Shared ReadOnly marshal As Control = StartThread()
 
+    ''' <summary>
+    ''' Seen once under Xvfb: the thread never signalled. It gets three tries before the tests fail.
+    ''' </summary>
     Private Shared Function StartThread() As Control
-        Dim ready As New ManualResetEvent(False)
-        Dim created As Control = Nothing
-        Dim t As New Thread(Sub()
-                                created = New Control()
-                                created.CreateControl()
-                                ready.Set()
-                                Application.Run()
-                            End Sub)
-        t.SetApartmentState(ApartmentState.STA)
-        t.IsBackground = True
-        t.Start()
-        ready.WaitOne()
-        Return created
+        Dim failure As Exception = Nothing
+        For attempt = 1 To 3
+            Dim ready As New ManualResetEvent(False)
+            Dim created As Control = Nothing
+            Dim t As New Thread(Sub()
+                                    Try
+                                        created = New Control()
+                                        created.CreateControl()
+                                    Catch ex As Exception
+                                        failure = ex
+                                    Finally
+                                        ready.Set()
+                                    End Try
+                                    If created IsNot Nothing AndAlso created.IsHandleCreated Then Application.Run()
+                                End Sub)
+            t.SetApartmentState(ApartmentState.STA)
+            t.IsBackground = True
+            t.Start()
+            If ready.WaitOne(30000) AndAlso created IsNot Nothing AndAlso created.IsHandleCreated Then Return created
+        Next
+        Throw New InvalidOperationException("The UI thread did not start.", failure)
     End Function
 
     Public Shared Function Run(Of T)(f As Func(Of T)) As T
