@@ -378,6 +378,7 @@ Public Class ApiServer
         ctx.Response.StatusCode = status
         ctx.Response.ContentType = contentType
         ctx.Response.ContentLength64 = bytes.Length
+        ctx.Response.KeepAlive = False
         ctx.Response.OutputStream.Write(bytes, 0, bytes.Length)
         ctx.Response.Close()
     End Sub
