@@ -25,12 +25,10 @@ Public Class DashboardTests
     End Function
 
     ''' <summary>
-    ''' Signs in and waits until the dashboard's statistics and recent activity have loaded.
+    ''' Signs in, which waits until the dashboard's statistics and recent activity have loaded.
     ''' </summary>
     Private Shared Function OpenDashboard() As FlowLayoutPanel
         SignIn()
-        Ui.WaitFor(Function() Forms.FrmHome.LblTotalInvoicesValue.Text <> "..." AndAlso
-                       Forms.FrmHome.FlowLayoutPanel1.Controls.OfType(Of SyvoNia.UChomeItem)().All(Function(i) i.LblTitle.Text <> "Loading..."))
         Return Ui.Run(Function() Forms.FrmHome.FlowLayoutPanel1)
     End Function
 
@@ -108,18 +106,18 @@ Public Class DashboardTests
         server = New StubServer()
         AddressBook.Use()
         SignIn()
-        Dim shown = Ui.Run(Function()
-                               Dim screens As New List(Of String)
-                               For Each click In {Sub() Forms.FrmHome.BtnCreateInvoice.PerformClick(), Sub() Forms.FrmHome.BtnPaymentRequest.PerformClick(),
-                                                  Sub() Forms.FrmHome.BtnViewContacts.PerformClick(), Sub() Forms.FrmHome.BtnViewReports.PerformClick()}
-                                   Forms.FrmMain.BtnDashBoard.PerformClick()
-                                   click()
-                                   screens.Add(Forms.FrmMain.PnlForms.Controls.Cast(Of Control)().Single().GetType().Name)
-                               Next
-                               Return screens
-                           End Function)
+        Dim shown As New List(Of String)
+        For Each click In {Sub() Forms.FrmHome.BtnCreateInvoice.PerformClick(), Sub() Forms.FrmHome.BtnPaymentRequest.PerformClick(),
+                           Sub() Forms.FrmHome.BtnViewContacts.PerformClick(), Sub() Forms.FrmHome.BtnViewReports.PerformClick()}
+            Ui.Run(Sub() Forms.FrmMain.BtnDashBoard.PerformClick())
+            ' The click closes the dashboard: its load ends first.
+            Ui.WaitFor(AddressOf Loaded)
+            shown.Add(Ui.Run(Function()
+                                 click()
+                                 Return Forms.FrmMain.PnlForms.Controls.Cast(Of Control)().Single().GetType().Name
+                             End Function))
+        Next
         Assert.Equal({"FrmSingleInvoice", "FrmPaymentRequest", "FrmContacts", "FrmInvoices"}, shown)
-        Ui.WaitFor(Function() Forms.FrmInvoices.LblTotalRecords.Text.StartsWith("Total:"))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -7,17 +7,18 @@ Public Class MainWindowTests
     Public Sub EachSidebarButtonShowsItsScreenInThePanel()
         AddressBook.Use()
         SignIn()
-        Dim shown = Ui.Run(Function()
-                               Dim main = Forms.FrmMain
-                               Dim screens As New List(Of String)
-                               For Each button In {main.BtnSingleInvoice, main.BtnPaymentRequest, main.BtnPaymentRequestReport, main.BtnContacts, main.BtnInvoiceReport, main.BtnDashBoard}
-                                   button.PerformClick()
-                                   Dim screen = DirectCast(main.PnlForms.Controls.Cast(Of Control)().Single(), Form)
-                                   Assert.True(Not screen.TopLevel AndAlso screen.Visible AndAlso screen.Dock = DockStyle.Fill AndAlso screen.FormBorderStyle = FormBorderStyle.None)
-                                   screens.Add(screen.GetType().Name)
-                               Next
-                               Return screens
-                           End Function)
+        Dim main = Ui.Run(Function() Forms.FrmMain)
+        Dim shown As New List(Of String)
+        For Each button In {main.BtnSingleInvoice, main.BtnPaymentRequest, main.BtnPaymentRequestReport, main.BtnContacts, main.BtnInvoiceReport, main.BtnDashBoard}
+            shown.Add(Ui.Run(Function()
+                                 button.PerformClick()
+                                 Dim screen = DirectCast(main.PnlForms.Controls.Cast(Of Control)().Single(), Form)
+                                 Assert.True(Not screen.TopLevel AndAlso screen.Visible AndAlso screen.Dock = DockStyle.Fill AndAlso screen.FormBorderStyle = FormBorderStyle.None)
+                                 Return screen.GetType().Name
+                             End Function))
+            ' The next click closes the screen: its load ends first.
+            Ui.WaitFor(AddressOf Loaded)
+        Next
         Assert.Equal({"FrmSingleInvoice", "FrmPaymentRequest", "FrmPaymentRequests", "FrmContacts", "FrmInvoices", "FrmHome"}, shown)
     End Sub
 

@@ -104,6 +104,7 @@ Public Class PaymentRequestTests
         closed.Stop()
 
         Ui.Run(Sub() Forms.FrmMain.BtnDashBoard.PerformClick())
+        Ui.WaitFor(AddressOf Loaded)
         Ui.Post(Sub() Forms.FrmMain.BtnPaymentRequestReport.PerformClick())
         Assert.StartsWith("Error loading payment requests:", Ui.AnswerMessageBox())
         Assert.Equal(0, Ui.Run(Function() Forms.FrmPaymentRequests.DataGridRequests.Rows.Count))

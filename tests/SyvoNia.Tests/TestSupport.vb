@@ -88,12 +88,13 @@ Public NotInheritable Class Ui
     End Function
 
     ''' <summary>
-    ''' Waits for the MessageBox that the program opened, answers it and returns its text.
+    ''' Waits for the MessageBox that the program opened, answers it and returns its text. It takes
+    ''' the newest box: one beneath it would not close before it.
     ''' </summary>
     Public Shared Function AnswerMessageBox(Optional answer As DialogResult = DialogResult.OK) As String
         Dim box As Form = Nothing
         WaitFor(Function()
-                    box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
+                    box = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
                     Return box IsNot Nothing
                 End Function)
         Dim text = Run(Function()
@@ -114,14 +115,21 @@ Public NotInheritable Class Ui
     End Function
 
     ''' <summary>
-    ''' Closes every open form, so the next test starts from new default instances.
+    ''' Waits until the screens shown in the test have loaded, so that no load fails once the
+    ''' stand-in is gone, then closes every open form, message boxes too, so the next test starts
+    ''' from new default instances.
     ''' </summary>
     Public Shared Sub CloseAll()
-        Run(Sub()
-                For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-                    f.Dispose()
-                Next
-            End Sub)
+        Try
+            WaitFor(AddressOf Session.Loaded)
+        Finally
+            Run(Sub()
+                    For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                        f.Dispose()
+                    Next
+                    Session.Screens.Clear()
+                End Sub)
+        End Try
     End Sub
 End Class
 
@@ -183,7 +191,7 @@ End Class
 
 ''' <summary>
 ''' Starts the program as its start does (FrmLogin, the main form) and signs in with the seed
-''' account, leaving FrmMain open with the dashboard.
+''' account, leaving FrmMain open with the dashboard loaded.
 ''' </summary>
 Friend Module Session
     ''' <summary>
@@ -195,14 +203,46 @@ Friend Module Session
         End Get
     End Property
 
+    ''' <summary>
+    ''' The screens that FrmMain has shown since the test began.
+    ''' </summary>
+    Friend ReadOnly Screens As New List(Of Form)
+
+    Private Sub Track(sender As Object, e As ControlEventArgs)
+        Screens.Add(DirectCast(e.Control, Form))
+    End Sub
+
+    ''' <summary>
+    ''' True once each screen shown has drawn what its load brought: the dashboard its figures and
+    ''' recent activity, Invoices and Payment Requests their count. A closed dashboard has let go of
+    ''' its rows, so only its figures tell. Run it on the UI thread.
+    ''' </summary>
+    Public Function Loaded() As Boolean
+        Return Screens.All(Function(screen)
+                               Select Case True
+                                   Case TypeOf screen Is SyvoNia.FrmHome
+                                       Dim home = DirectCast(screen, SyvoNia.FrmHome)
+                                       Return home.LblTotalInvoicesValue.Text <> "..." AndAlso
+                                           home.FlowLayoutPanel1.Controls.OfType(Of SyvoNia.UChomeItem)().All(Function(i) i.LblTitle.Text <> "Loading...")
+                                   Case TypeOf screen Is SyvoNia.FrmInvoices
+                                       Return DirectCast(screen, SyvoNia.FrmInvoices).LblTotalRecords.Text <> "Loading..."
+                                   Case TypeOf screen Is SyvoNia.FrmPaymentRequests
+                                       Return DirectCast(screen, SyvoNia.FrmPaymentRequests).LblTotalRecords.Text <> "Loading..."
+                               End Select
+                               Return True
+                           End Function)
+    End Function
+
     Public Sub SignIn(Optional userName As String = "admin", Optional password As String = "admin123")
         Ui.Run(Sub()
+                   RemoveHandler Forms.FrmMain.PnlForms.ControlAdded, AddressOf Track
+                   AddHandler Forms.FrmMain.PnlForms.ControlAdded, AddressOf Track
                    Forms.FrmLogin.Show()
                    Forms.FrmLogin.TxtUserName.Text = userName
                    Forms.FrmLogin.TxtPassword.Text = password
                    Forms.FrmLogin.BtnSignIn.PerformClick()
                End Sub)
-        Ui.WaitFor(Function() Forms.FrmMain.Visible)
+        Ui.WaitFor(Function() Forms.FrmMain.Visible AndAlso Loaded())
     End Sub
 
     ''' <summary>
