@@ -31,6 +31,8 @@ Public Class FrmContactPicker
         LoadContacts()
         ' Setup ListView columns
         SetupListView()
+        ' Attached before the first row is preselected, so Select is enabled along with it
+        AddHandler ListView1.SelectedIndexChanged, AddressOf ListView1_SelectedIndexChanged
         ' Initial refresh
         RefreshContactsList()
         ' Focus on search textbox
@@ -39,7 +41,6 @@ Public Class FrmContactPicker
         AddHandler TxtSearch.TextChanged, AddressOf TxtSearch_TextChanged
         ' Handle ListView events
         AddHandler ListView1.DoubleClick, AddressOf ListView1_DoubleClick
-        AddHandler ListView1.SelectedIndexChanged, AddressOf ListView1_SelectedIndexChanged
         AddHandler ListView1.KeyDown, AddressOf ListView1_KeyDown
     End Sub
 
@@ -127,11 +128,11 @@ Public Class FrmContactPicker
         Else
             filteredContacts = contacts.Where(Function(c)
                                                   ' Both sides are lower-cased because Contains is
-                                                  ' case-sensitive. Name, Mobile and Email must not be
-                                                  ' Nothing or this throws; only Address is checked.
+                                                  ' case-sensitive. Name must not be Nothing or this
+                                                  ' throws; Mobile, Email and Address are checked.
                                                   Return c.Name.ToLower().Contains(searchText) OrElse
-                                           c.Mobile.ToLower().Contains(searchText) OrElse
-                                           c.Email.ToLower().Contains(searchText) OrElse
+                                           (c.Mobile IsNot Nothing AndAlso c.Mobile.ToLower().Contains(searchText)) OrElse
+                                           (c.Email IsNot Nothing AndAlso c.Email.ToLower().Contains(searchText)) OrElse
                                            (c.Address IsNot Nothing AndAlso c.Address.ToLower().Contains(searchText))
                                               End Function).ToList()
         End If
@@ -202,21 +203,22 @@ Public Class FrmContactPicker
 
     ' Public method to show the dialog and return selected contact
     Public Shared Function ShowContactPicker(Optional owner As Form = Nothing, Optional searchFilter As String = "") As Contact
-        Dim picker As New FrmContactPicker()
-        If Not String.IsNullOrEmpty(searchFilter) Then
-            picker.TxtSearch.Text = searchFilter
-        End If
-        Dim result As DialogResult
-        If owner IsNot Nothing Then
-            result = picker.ShowDialog(owner)
-        Else
-            result = picker.ShowDialog()
-        End If
-        If result = DialogResult.OK Then
-            ' Only the OK path sets this; Cancel and closing the window return Nothing.
-            Return picker.selectedContact
-        End If
-        Return Nothing
+        Using picker As New FrmContactPicker()
+            If Not String.IsNullOrEmpty(searchFilter) Then
+                picker.TxtSearch.Text = searchFilter
+            End If
+            Dim result As DialogResult
+            If owner IsNot Nothing Then
+                result = picker.ShowDialog(owner)
+            Else
+                result = picker.ShowDialog()
+            End If
+            If result = DialogResult.OK Then
+                ' Only the OK path sets this; Cancel and closing the window return Nothing.
+                Return picker.selectedContact
+            End If
+            Return Nothing
+        End Using
     End Function
 
     Private Sub ListView1_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles ListView1.SelectedIndexChanged

@@ -9,7 +9,8 @@ Public Class SingleInvoiceTests
     Public Sub New()
         AddressBook.Use("[{""Name"":""Alice Martin"",""Mobile"":""55510001"",""Email"":""alice@example.com"",""Address"":""Doha""}," &
                         "{""Name"":""Bob Stone"",""Mobile"":""55520002"",""Email"":""bob@example.org"",""Address"":null}," &
-                        "{""Name"":""Carol King"",""Mobile"":""55530003"",""Email"":""carol@example.org"",""Address"":""Lusail""}]")
+                        "{""Name"":""Carol King"",""Mobile"":""55530003"",""Email"":""carol@example.org"",""Address"":""Lusail""}," &
+                        "{""Name"":""Dan Ross"",""Mobile"":null,""Email"":null,""Address"":""Wakra""}]")
     End Sub
 
     ''' <summary>
@@ -142,9 +143,9 @@ Public Class SingleInvoiceTests
     Public Sub ThePickerSearchesPicksWithEnterOrDoubleClickAndEscapeLeavesTheFields()
         OpenNewInvoice()
         Dim picker = Open(Of FrmContactPicker)(Function() Forms.FrmSingleInvoice.BtnPickContact)
-        Ui.WaitFor(Function() picker.ListView1.Items.Count = 3)
+        Ui.WaitFor(Function() picker.ListView1.Items.Count = 4)
         Ui.Run(Sub()
-                   ' The search ignores case and looks at email and mobile too.
+                   ' The search ignores case and looks at email and mobile too, where a contact has them.
                    picker.TxtSearch.Text = "EXAMPLE.ORG"
                    Assert.Equal("Found 2 contact(s)", picker.LblStatus.Text)
                    picker.TxtSearch.Text = "5552"
