@@ -218,8 +218,9 @@ Public Class FrmSchedulePayment
     Private Sub DataGridView1_CellValidating(sender As Object, e As DataGridViewCellValidatingEventArgs)
         If e.ColumnIndex = 1 Then ' Validate amount column
             Dim value As Decimal
-            ' A blank cell is accepted. value then stays 0, so the negative check passes.
-            If Not String.IsNullOrWhiteSpace(e.FormattedValue.ToString()) AndAlso Not Decimal.TryParse(e.FormattedValue.ToString(), value) Then
+            ' A blank cell is accepted. value then stays 0, so the negative check passes. A cell
+            ' left unedited shows its amount in the column's "QAR" format, so the prefix is dropped.
+            If Not String.IsNullOrWhiteSpace(e.FormattedValue.ToString()) AndAlso Not Decimal.TryParse(e.FormattedValue.ToString().Replace("QAR", ""), value) Then
                 MessageBox.Show("Please enter a valid amount.", "Invalid Amount", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 e.Cancel = True
             ElseIf value < 0 Then

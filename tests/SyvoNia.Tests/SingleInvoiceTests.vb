@@ -235,6 +235,12 @@ Public Class SingleInvoiceTests
                    Assert.False(plan.BtnOK.Enabled)
                    Assert.Equal("⚠ Schedule total (QAR 100.00) must equal invoice total (QAR 300.00)", plan.LblValidation.Text)
                End Sub)
+        ' Leaving an amount cell as it is validates the text it shows, "QAR 100.00".
+        Dim leaving = Ui.Run(Function() CType(Activator.CreateInstance(GetType(DataGridViewCellValidatingEventArgs), BindingFlags.NonPublic Or BindingFlags.Instance,
+                                                                       Nothing, {1, 0, plan.DataGridView1.Rows(0).Cells("Amount").FormattedValue}, Nothing), DataGridViewCellValidatingEventArgs))
+        Ui.Post(Sub() Ui.Raise(plan.DataGridView1, "OnCellValidating", leaving))
+        Assert.False(Ui.MessageBoxOpen())
+        Assert.False(leaving.Cancel)
         For Each refusal In {({today.AddDays(-1), 100D, today.AddDays(20), 200D}, "Payment date in row 1 cannot be in the past."),
                              ({today.AddDays(10), 300D, today.AddDays(20), DBNull.Value}, "Row 2 is incomplete."),
                              ({today.AddDays(10), 100D, today.AddDays(10), 200D}, "Duplicate payment date found:")}
