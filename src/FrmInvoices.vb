@@ -355,7 +355,7 @@ Public Class FrmInvoices
                 If Not row.IsNewRow Then
                     Dim cells = row.Cells.Cast(Of DataGridViewCell)() _
                     .Where(Function(c) c.OwningColumn.Visible AndAlso c.OwningColumn.Name <> "Action") _
-                    .Select(Function(c) $"""{If(c.Value IsNot Nothing, c.Value.ToString(), "")}""")
+                    .Select(Function(c) $"""{If(c.Value IsNot Nothing, c.Value.ToString().Replace("""", """"""), "")}""")
                     writer.WriteLine(String.Join(",", cells))
                 End If
             Next

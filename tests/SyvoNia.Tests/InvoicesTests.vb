@@ -16,7 +16,7 @@ Public Class InvoicesTests
             New With {.InvoiceID = 1, .AccountID = 1, .InvoiceType = 1, .Name = "Karim Haddad", .Phone = "5550101", .Email = "karim@example.com", .Description = "Website design",
                       .InvoiceDate = DateTime.Now.AddDays(-1), .Amount = 100, .CollectAmount = 100,
                       .SinglePaymentRule = New With {.DueDate = Date.Today.AddDays(10), .ExpiryDate = Date.Today.AddDays(30)}},
-            New With {.InvoiceID = 2, .AccountID = 1, .InvoiceType = 2, .Name = "Lina Carter", .Phone = "5550102", .Email = "lina@example.com", .Description = "Kitchen",
+            New With {.InvoiceID = 2, .AccountID = 1, .InvoiceType = 2, .Name = "Lina Carter", .Phone = "5550102", .Email = "lina@example.com", .Description = "Kitchen ""L"" shape",
                       .InvoiceDate = DateTime.Now.AddDays(-2), .Amount = 100, .CollectAmount = 100, .PrePostPaymentRule = rule(True, False)},
             New With {.InvoiceID = 3, .AccountID = 1, .InvoiceType = 2, .Name = "Sara Haddad", .Phone = "5550103", .Email = "sara@example.com", .Description = "Garden",
                       .InvoiceDate = DateTime.Now.AddDays(-3), .Amount = 100, .CollectAmount = 100, .PrePostPaymentRule = rule(False, False)},
@@ -139,7 +139,8 @@ Public Class InvoicesTests
         Assert.Equal("""ID"",""Customer Name"",""Phone"",""Email"",""Amount"",""Invoice Date"",""Type"",""Status"",""Description""", lines(0))
         Assert.Equal(5, lines.Length)
         Assert.StartsWith("""2"",""Lina Carter"",""5550102"",""lina@example.com"",""100.0"",", lines(2))
-        Assert.EndsWith(",""Pre/Post"",""Pre-Payment Collected"",""Kitchen""", lines(2))
+        ' A quote in a field is doubled, so the columns stay in place.
+        Assert.EndsWith(",""Pre/Post"",""Pre-Payment Collected"",""Kitchen """"L"""" shape""", lines(2))
     End Sub
 
     Private Shared Iterator Function Descendants(parent As Control) As IEnumerable(Of Control)
