@@ -229,7 +229,7 @@ Public Class FrmHome
 
             ' The list is cleared and a loading placeholder is shown at once. The worker replaces
             ' it with data, the empty placeholder or an error item.
-            FlowLayoutPanel1.Controls.Clear()
+            ClearTransactionItems()
 
             Dim loadingItem As New UChomeItem()
             loadingItem.LblTitle.Text = "Loading..."
@@ -239,9 +239,10 @@ Public Class FrmHome
             FlowLayoutPanel1.Controls.Add(loadingItem)
 
             ' The request runs on its own background thread, and all control updates go back
-            ' through Invoke. Each call starts a new thread, so with a 30 s request timeout and a
-            ' 15 s tick two requests can be in flight at once, and whichever finishes last draws
-            ' the list.
+            ' through Invoke; an error goes through BeginInvoke, which does not wait on a form
+            ' that may be closing. Each call starts a new thread, so with a 30 s request timeout
+            ' and a 15 s tick two requests can be in flight at once, and whichever finishes last
+            ' draws the list.
             Dim t As New Threading.Thread(AddressOf LoadTransactionsFromAPI)
             t.IsBackground = True
             t.Start()
@@ -296,14 +297,14 @@ Public Class FrmHome
             End If
 
             If InvokeRequired Then
-                Invoke(New UpdateErrorDelegate(AddressOf ShowTransactionError), errorMessage)
+                BeginInvoke(New UpdateErrorDelegate(AddressOf ShowTransactionError), errorMessage)
             Else
                 ShowTransactionError(errorMessage)
             End If
         Catch ex As Exception
             Dim errorMessage = $"Error: {ex.Message}"
             If InvokeRequired Then
-                Invoke(New UpdateErrorDelegate(AddressOf ShowTransactionError), errorMessage)
+                BeginInvoke(New UpdateErrorDelegate(AddressOf ShowTransactionError), errorMessage)
             Else
                 ShowTransactionError(errorMessage)
             End If
@@ -313,7 +314,7 @@ Public Class FrmHome
     Private Delegate Sub UpdateTransactionsDelegate(result As TransactionApiResponse)
     Private Sub UpdateTransactionsUI(result As TransactionApiResponse)
         Try
-            FlowLayoutPanel1.Controls.Clear()
+            ClearTransactionItems()
 
             ' Both conditions are evaluated. A null result throws here and lands in the Catch,
             ' which shows the error item instead. Missing or empty data shows the "No Recent
@@ -409,9 +410,18 @@ Public Class FrmHome
             Return transactionDate.ToString("MMM dd")
         End Try
     End Function
+    ''' <summary>
+    ''' Empties the recent-activity list. Each row is disposed, which takes it out of the list and
+    ''' frees its window handles; the list is refilled every 15 seconds.
+    ''' </summary>
+    Private Sub ClearTransactionItems()
+        For Each item In FlowLayoutPanel1.Controls.Cast(Of Control)().ToList()
+            item.Dispose()
+        Next
+    End Sub
     Private Sub ShowTransactionError(errorMessage As String)
         Try
-            FlowLayoutPanel1.Controls.Clear()
+            ClearTransactionItems()
 
             Dim errorItem As New UChomeItem()
             errorItem.LblTitle.Text = "Error"

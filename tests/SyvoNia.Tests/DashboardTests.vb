@@ -49,6 +49,13 @@ Public Class DashboardTests
         Assert.Equal({"Invoice to Karim Haddad|Website design|5 min ago|2,500.00",
                       "Request to Omar Nasser|Training|30 min ago|900.00",
                       "Invoice to Lina Carter|Invoice #2|2 days ago|5,000.00"}, Rows(panel))
+
+        ' Load runs the refresh that the 15-second tick runs; the rows it replaces are disposed.
+        Dim before = Ui.Run(Function() panel.Controls.Cast(Of Control)().ToList())
+        Ui.Run(Sub() Ui.Raise(Forms.FrmHome, "OnLoad", EventArgs.Empty))
+        Ui.WaitFor(AddressOf Loaded)
+        Assert.Equal(3, Rows(panel).Length)
+        Assert.True(before.All(Function(c) c.IsDisposed))
     End Sub
 
     <Fact>
