@@ -54,10 +54,10 @@ Public Class FrmPrePost
             e.Handled = True
         End If
 
-        ' Only allow one decimal point
+        ' Only allow one decimal point; a point in the selection is typed over
         If e.KeyChar = "."c Then
             Dim box = CType(sender, TextBox)
-            If box.Text.IndexOf("."c) > -1 Then
+            If box.Text.IndexOf("."c) > -1 AndAlso box.SelectedText.IndexOf("."c) = -1 Then
                 e.Handled = True
             End If
         End If
