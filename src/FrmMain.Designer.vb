@@ -24,8 +24,8 @@ Partial Class FrmMain
     Private Sub InitializeComponent()
         components = New ComponentModel.Container()
         Dim resources As ComponentModel.ComponentResourceManager = New ComponentModel.ComponentResourceManager(GetType(FrmMain))
-        Panel1 = New Panel()
-        BtnInvoices = New Button()
+        PanelSidebar = New Panel()
+        BtnSignOut = New Button()
         BtnContacts = New Button()
         BtnPaymentRequestReport = New Button()
         BtnInvoiceReport = New Button()
@@ -35,49 +35,49 @@ Partial Class FrmMain
         Panel2 = New Panel()
         PictureBoxLogo = New PictureBox()
         LblTitle = New Label()
-        Button8 = New Button()
+        BtnExit = New Button()
         PnlForms = New Panel()
         ToolTip1 = New ToolTip(components)
-        Button1 = New Button()
-        Panel1.SuspendLayout()
+        BtnMinimize = New Button()
+        PanelSidebar.SuspendLayout()
         Panel2.SuspendLayout()
         CType(PictureBoxLogo, ComponentModel.ISupportInitialize).BeginInit()
         SuspendLayout()
         ' 
-        ' Panel1
+        ' PanelSidebar
         ' 
-        Panel1.BackColor = Color.FromArgb(CByte(24), CByte(30), CByte(54))
-        Panel1.Controls.Add(BtnInvoices)
-        Panel1.Controls.Add(BtnContacts)
-        Panel1.Controls.Add(BtnPaymentRequestReport)
-        Panel1.Controls.Add(BtnInvoiceReport)
-        Panel1.Controls.Add(BtnPaymentRequest)
-        Panel1.Controls.Add(BtnSingleInvoice)
-        Panel1.Controls.Add(BtnDashBoard)
-        Panel1.Controls.Add(Panel2)
-        Panel1.Location = New Point(2, 2)
-        Panel1.Name = "Panel1"
-        Panel1.Size = New Size(214, 573)
-        Panel1.TabIndex = 0
+        PanelSidebar.BackColor = Color.FromArgb(CByte(24), CByte(30), CByte(54))
+        PanelSidebar.Controls.Add(BtnSignOut)
+        PanelSidebar.Controls.Add(BtnContacts)
+        PanelSidebar.Controls.Add(BtnPaymentRequestReport)
+        PanelSidebar.Controls.Add(BtnInvoiceReport)
+        PanelSidebar.Controls.Add(BtnPaymentRequest)
+        PanelSidebar.Controls.Add(BtnSingleInvoice)
+        PanelSidebar.Controls.Add(BtnDashBoard)
+        PanelSidebar.Controls.Add(Panel2)
+        PanelSidebar.Location = New Point(2, 2)
+        PanelSidebar.Name = "PanelSidebar"
+        PanelSidebar.Size = New Size(214, 573)
+        PanelSidebar.TabIndex = 0
         ' 
-        ' BtnInvoices
+        ' BtnSignOut
         ' 
-        BtnInvoices.Dock = DockStyle.Top
-        BtnInvoices.FlatAppearance.BorderColor = Color.FromArgb(CByte(24), CByte(30), CByte(54))
-        BtnInvoices.FlatAppearance.BorderSize = 0
-        BtnInvoices.FlatAppearance.MouseDownBackColor = Color.FromArgb(CByte(46), CByte(51), CByte(73))
-        BtnInvoices.FlatAppearance.MouseOverBackColor = Color.FromArgb(CByte(46), CByte(51), CByte(73))
-        BtnInvoices.FlatStyle = FlatStyle.Flat
-        BtnInvoices.ForeColor = Color.FromArgb(CByte(15), CByte(116), CByte(220))
-        BtnInvoices.Image = CType(resources.GetObject("BtnInvoices.Image"), Image)
-        BtnInvoices.Location = New Point(0, 448)
-        BtnInvoices.Name = "BtnInvoices"
-        BtnInvoices.Size = New Size(214, 50)
-        BtnInvoices.TabIndex = 8
-        BtnInvoices.Text = "SIGN OUT"
-        BtnInvoices.TextImageRelation = TextImageRelation.ImageAboveText
-        ToolTip1.SetToolTip(BtnInvoices, "Sign out from system")
-        BtnInvoices.UseVisualStyleBackColor = True
+        BtnSignOut.Dock = DockStyle.Top
+        BtnSignOut.FlatAppearance.BorderColor = Color.FromArgb(CByte(24), CByte(30), CByte(54))
+        BtnSignOut.FlatAppearance.BorderSize = 0
+        BtnSignOut.FlatAppearance.MouseDownBackColor = Color.FromArgb(CByte(46), CByte(51), CByte(73))
+        BtnSignOut.FlatAppearance.MouseOverBackColor = Color.FromArgb(CByte(46), CByte(51), CByte(73))
+        BtnSignOut.FlatStyle = FlatStyle.Flat
+        BtnSignOut.ForeColor = Color.FromArgb(CByte(15), CByte(116), CByte(220))
+        BtnSignOut.Image = CType(resources.GetObject("BtnSignOut.Image"), Image)
+        BtnSignOut.Location = New Point(0, 448)
+        BtnSignOut.Name = "BtnSignOut"
+        BtnSignOut.Size = New Size(214, 50)
+        BtnSignOut.TabIndex = 8
+        BtnSignOut.Text = "SIGN OUT"
+        BtnSignOut.TextImageRelation = TextImageRelation.ImageAboveText
+        ToolTip1.SetToolTip(BtnSignOut, "Sign out from system")
+        BtnSignOut.UseVisualStyleBackColor = True
         ' 
         ' BtnContacts
         ' 
@@ -223,18 +223,18 @@ Partial Class FrmMain
         LblTitle.TabIndex = 4
         LblTitle.Text = "Dashboard"
         ' 
-        ' Button8
+        ' BtnExit
         ' 
-        Button8.FlatAppearance.BorderSize = 0
-        Button8.FlatStyle = FlatStyle.Flat
-        Button8.Font = New Font("Marlett", 8.25F)
-        Button8.ForeColor = Color.FromArgb(CByte(150), CByte(156), CByte(172))
-        Button8.Location = New Point(1055, 6)
-        Button8.Name = "Button8"
-        Button8.Size = New Size(22, 23)
-        Button8.TabIndex = 11
-        Button8.Text = "r"
-        Button8.UseVisualStyleBackColor = True
+        BtnExit.FlatAppearance.BorderSize = 0
+        BtnExit.FlatStyle = FlatStyle.Flat
+        BtnExit.Font = New Font("Marlett", 8.25F)
+        BtnExit.ForeColor = Color.FromArgb(CByte(150), CByte(156), CByte(172))
+        BtnExit.Location = New Point(1055, 6)
+        BtnExit.Name = "BtnExit"
+        BtnExit.Size = New Size(22, 23)
+        BtnExit.TabIndex = 11
+        BtnExit.Text = "r"
+        BtnExit.UseVisualStyleBackColor = True
         ' 
         ' PnlForms
         ' 
@@ -247,18 +247,18 @@ Partial Class FrmMain
         ' 
         ToolTip1.IsBalloon = True
         ' 
-        ' Button1
+        ' BtnMinimize
         ' 
-        Button1.FlatAppearance.BorderSize = 0
-        Button1.FlatStyle = FlatStyle.Flat
-        Button1.Font = New Font("Marlett", 8.25F)
-        Button1.ForeColor = Color.FromArgb(CByte(150), CByte(156), CByte(172))
-        Button1.Location = New Point(1034, 4)
-        Button1.Name = "Button1"
-        Button1.Size = New Size(22, 23)
-        Button1.TabIndex = 13
-        Button1.Text = "0"
-        Button1.UseVisualStyleBackColor = True
+        BtnMinimize.FlatAppearance.BorderSize = 0
+        BtnMinimize.FlatStyle = FlatStyle.Flat
+        BtnMinimize.Font = New Font("Marlett", 8.25F)
+        BtnMinimize.ForeColor = Color.FromArgb(CByte(150), CByte(156), CByte(172))
+        BtnMinimize.Location = New Point(1034, 4)
+        BtnMinimize.Name = "BtnMinimize"
+        BtnMinimize.Size = New Size(22, 23)
+        BtnMinimize.TabIndex = 13
+        BtnMinimize.Text = "0"
+        BtnMinimize.UseVisualStyleBackColor = True
         ' 
         ' FrmMain
         ' 
@@ -266,37 +266,37 @@ Partial Class FrmMain
         AutoScaleMode = AutoScaleMode.Font
         BackColor = Color.FromArgb(CByte(46), CByte(51), CByte(73))
         ClientSize = New Size(1085, 577)
-        Controls.Add(Button1)
+        Controls.Add(BtnMinimize)
         Controls.Add(PnlForms)
-        Controls.Add(Button8)
+        Controls.Add(BtnExit)
         Controls.Add(LblTitle)
-        Controls.Add(Panel1)
+        Controls.Add(PanelSidebar)
         DoubleBuffered = True
         FormBorderStyle = FormBorderStyle.None
         Icon = CType(resources.GetObject("$this.Icon"), Icon)
         Name = "FrmMain"
         StartPosition = FormStartPosition.CenterScreen
         Text = "Form1"
-        Panel1.ResumeLayout(False)
+        PanelSidebar.ResumeLayout(False)
         Panel2.ResumeLayout(False)
         CType(PictureBoxLogo, ComponentModel.ISupportInitialize).EndInit()
         ResumeLayout(False)
         PerformLayout()
     End Sub
 
-    Friend WithEvents Panel1 As Panel
+    Friend WithEvents PanelSidebar As Panel
     Friend WithEvents PictureBoxLogo As PictureBox
     Friend WithEvents BtnDashBoard As Button
     Friend WithEvents Panel2 As Panel
     Friend WithEvents LblTitle As Label
-    Friend WithEvents Button8 As Button
+    Friend WithEvents BtnExit As Button
     Friend WithEvents PnlForms As Panel
     Friend WithEvents BtnPaymentRequestReport As Button
     Friend WithEvents BtnInvoiceReport As Button
     Friend WithEvents BtnPaymentRequest As Button
     Friend WithEvents BtnSingleInvoice As Button
-    Friend WithEvents BtnInvoices As Button
+    Friend WithEvents BtnSignOut As Button
     Friend WithEvents BtnContacts As Button
     Friend WithEvents ToolTip1 As ToolTip
-    Friend WithEvents Button1 As Button
+    Friend WithEvents BtnMinimize As Button
 End Class

@@ -54,12 +54,12 @@ Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' Every button in Panel1 goes back to the panel colour, then the pressed one takes the form
-    ''' background colour so it looks joined to the content area.
+    ''' Every button in PanelSidebar goes back to the panel colour, then the pressed one takes the
+    ''' form background colour so it looks joined to the content area.
     ''' </summary>
     Private Sub Button_MouseDown(sender As Object, e As EventArgs) Handles BtnDashBoard.MouseDown, BtnInvoiceReport.MouseDown, BtnSingleInvoice.MouseDown, BtnPaymentRequest.MouseDown
         ' Réinitialiser la couleur de fond de tous les boutons
-        For Each ctrl As Control In Panel1.Controls
+        For Each ctrl As Control In PanelSidebar.Controls
             If TypeOf ctrl Is Button Then
                 ctrl.BackColor = Color.FromArgb(24, 30, 54)
             End If
@@ -70,7 +70,7 @@ Public Class FrmMain
     End Sub
 
 
-    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles BtnInvoices.Click
+    Private Sub BtnSignOut_Click(sender As Object, e As EventArgs) Handles BtnSignOut.Click
         FrmLogin.Show()
         Close()
     End Sub
@@ -82,14 +82,14 @@ Public Class FrmMain
         ShowForm(FrmSingleInvoice)
     End Sub
 
-    Private Sub Button3_Click_1(sender As Object, e As EventArgs) Handles BtnPaymentRequest.Click
+    Private Sub BtnPaymentRequest_Click(sender As Object, e As EventArgs) Handles BtnPaymentRequest.Click
 
         ' Afficher le formulaire FrmPaymentRequest dans PnlForms
         ShowForm(FrmPaymentRequest)
 
     End Sub
 
-    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
+    Private Sub BtnExit_Click(sender As Object, e As EventArgs) Handles BtnExit.Click
         ' Afficher le MessageBox de confirmation
         Dim result As DialogResult = MsgBox("Are you sure you want to exit?", vbYesNo + vbQuestion, "Exit Confirmation")
 
@@ -121,7 +121,7 @@ Public Class FrmMain
         ShowForm(FrmInvoices)
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub BtnMinimize_Click(sender As Object, e As EventArgs) Handles BtnMinimize.Click
         ' The window has no system caption, so this button stands in for its minimize box.
         Me.WindowState = FormWindowState.Minimized
 

@@ -23,12 +23,12 @@ Public Class MainWindowTests
     End Sub
 
     ''' <summary>
-    ''' Minimize (Button1) is not checked here: under Xvfb no window manager iconifies a window.
+    ''' Minimize (BtnMinimize) is not checked here: under Xvfb no window manager iconifies a window.
     ''' </summary>
     <Fact>
     Public Sub ExitAsksFirst()
         SignIn()
-        Ui.Post(Sub() Forms.FrmMain.Button8.PerformClick())
+        Ui.Post(Sub() Forms.FrmMain.BtnExit.PerformClick())
         Assert.Equal("Are you sure you want to exit?", Ui.AnswerMessageBox(DialogResult.No))
         Assert.True(Ui.Run(Function() Application.OpenForms.OfType(Of SyvoNia.FrmMain)().Any()))
     End Sub
@@ -36,7 +36,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub SignOutGoesBackToSignInAndSigningInAgainWorks()
         SignIn()
-        Ui.Run(Sub() Forms.FrmMain.BtnInvoices.PerformClick())
+        Ui.Run(Sub() Forms.FrmMain.BtnSignOut.PerformClick())
         Assert.True(Ui.Run(Function() Forms.FrmLogin.Visible AndAlso Not Application.OpenForms.OfType(Of SyvoNia.FrmMain)().Any()))
         SignIn()
         Ui.WaitFor(Function() Forms.FrmHome.LblWelcomeTitle.Text = "Welcome back, Admin!")
