@@ -28,7 +28,7 @@ Partial Class FrmContactPicker
         Me.BtnClearSearch = New System.Windows.Forms.Button()
         Me.TxtSearch = New SyvoNia.UsrCrtlTextBox()
         Me.PanelContent = New System.Windows.Forms.Panel()
-        Me.ListView1 = New System.Windows.Forms.ListView()
+        Me.ListContacts = New System.Windows.Forms.ListView()
         Me.ColumnHeader1 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.ColumnHeader2 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.ColumnHeader3 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
@@ -107,7 +107,7 @@ Partial Class FrmContactPicker
         'PanelContent
         '
         Me.PanelContent.BackColor = System.Drawing.Color.FromArgb(CType(CType(46, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(73, Byte), Integer))
-        Me.PanelContent.Controls.Add(Me.ListView1)
+        Me.PanelContent.Controls.Add(Me.ListContacts)
         Me.PanelContent.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelContent.Location = New System.Drawing.Point(0, 95)
         Me.PanelContent.Name = "PanelContent"
@@ -115,24 +115,24 @@ Partial Class FrmContactPicker
         Me.PanelContent.Size = New System.Drawing.Size(700, 305)
         Me.PanelContent.TabIndex = 2
         '
-        'ListView1
+        'ListContacts
         '
-        Me.ListView1.BackColor = System.Drawing.Color.White
-        Me.ListView1.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.ListView1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4})
-        Me.ListView1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ListView1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ListView1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(51, Byte), Integer), CType(CType(58, Byte), Integer), CType(CType(83, Byte), Integer))
-        Me.ListView1.FullRowSelect = True
-        Me.ListView1.GridLines = True
-        Me.ListView1.HideSelection = False
-        Me.ListView1.Location = New System.Drawing.Point(15, 10)
-        Me.ListView1.MultiSelect = False
-        Me.ListView1.Name = "ListView1"
-        Me.ListView1.Size = New System.Drawing.Size(670, 285)
-        Me.ListView1.TabIndex = 0
-        Me.ListView1.UseCompatibleStateImageBehavior = False
-        Me.ListView1.View = System.Windows.Forms.View.Details
+        Me.ListContacts.BackColor = System.Drawing.Color.White
+        Me.ListContacts.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.ListContacts.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4})
+        Me.ListContacts.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ListContacts.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ListContacts.ForeColor = System.Drawing.Color.FromArgb(CType(CType(51, Byte), Integer), CType(CType(58, Byte), Integer), CType(CType(83, Byte), Integer))
+        Me.ListContacts.FullRowSelect = True
+        Me.ListContacts.GridLines = True
+        Me.ListContacts.HideSelection = False
+        Me.ListContacts.Location = New System.Drawing.Point(15, 10)
+        Me.ListContacts.MultiSelect = False
+        Me.ListContacts.Name = "ListContacts"
+        Me.ListContacts.Size = New System.Drawing.Size(670, 285)
+        Me.ListContacts.TabIndex = 0
+        Me.ListContacts.UseCompatibleStateImageBehavior = False
+        Me.ListContacts.View = System.Windows.Forms.View.Details
         '
         'ColumnHeader1
         '
@@ -244,7 +244,7 @@ Partial Class FrmContactPicker
     Friend WithEvents TxtSearch As UsrCrtlTextBox
     Friend WithEvents BtnClearSearch As Button
     Friend WithEvents PanelContent As Panel
-    Friend WithEvents ListView1 As ListView
+    Friend WithEvents ListContacts As ListView
     Friend WithEvents ColumnHeader1 As ColumnHeader
     Friend WithEvents ColumnHeader2 As ColumnHeader
     Friend WithEvents ColumnHeader3 As ColumnHeader

@@ -32,7 +32,7 @@ Public Class FrmContactPicker
         ' Setup ListView columns
         SetupListView()
         ' Attached before the first row is preselected, so Select is enabled along with it
-        AddHandler ListView1.SelectedIndexChanged, AddressOf ListView1_SelectedIndexChanged
+        AddHandler ListContacts.SelectedIndexChanged, AddressOf ListContacts_SelectedIndexChanged
         ' Initial refresh
         RefreshContactsList()
         ' Focus on search textbox
@@ -40,8 +40,8 @@ Public Class FrmContactPicker
         ' Handle search text changed
         AddHandler TxtSearch.TextChanged, AddressOf TxtSearch_TextChanged
         ' Handle ListView events
-        AddHandler ListView1.DoubleClick, AddressOf ListView1_DoubleClick
-        AddHandler ListView1.KeyDown, AddressOf ListView1_KeyDown
+        AddHandler ListContacts.DoubleClick, AddressOf ListContacts_DoubleClick
+        AddHandler ListContacts.KeyDown, AddressOf ListContacts_KeyDown
     End Sub
 
     ''' <summary>
@@ -80,7 +80,7 @@ Public Class FrmContactPicker
     End Sub
 
     Private Sub SetupListView()
-        With ListView1
+        With ListContacts
             .View = View.Details
             .FullRowSelect = True
             .GridLines = True
@@ -101,7 +101,7 @@ Public Class FrmContactPicker
     End Sub
 
     Private Sub RefreshContactsList()
-        ListView1.Items.Clear()
+        ListContacts.Items.Clear()
         For Each contact As Contact In filteredContacts
             Dim item As New ListViewItem(contact.Name)
             item.SubItems.Add(contact.Mobile)
@@ -110,15 +110,15 @@ Public Class FrmContactPicker
             ' The Tag carries the contact back out; selection reads it from here rather than from
             ' the row text.
             item.Tag = contact ' Store the contact object in the item's Tag
-            ListView1.Items.Add(item)
+            ListContacts.Items.Add(item)
         Next
         ' Update status
         LblStatus.Text = $"Found {filteredContacts.Count} contact(s)"
         ' Select first item if available
-        If ListView1.Items.Count > 0 Then
+        If ListContacts.Items.Count > 0 Then
             ' The first match is preselected so Enter picks the top result without any arrow keys.
-            ListView1.Items(0).Selected = True
-            ListView1.Items(0).Focused = True
+            ListContacts.Items(0).Selected = True
+            ListContacts.Items(0).Focused = True
         End If
     End Sub
     Private Sub TxtSearch_TextChanged(sender As Object, e As EventArgs)
@@ -138,13 +138,13 @@ Public Class FrmContactPicker
         End If
         RefreshContactsList()
     End Sub
-    Private Sub ListView1_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub ListContacts_DoubleClick(sender As Object, e As EventArgs)
         SelectCurrentContact()
     End Sub
-    Private Sub ListView1_SelectedIndexChanged(sender As Object, e As EventArgs)
-        BtnSelect.Enabled = ListView1.SelectedItems.Count > 0
+    Private Sub ListContacts_SelectedIndexChanged(sender As Object, e As EventArgs)
+        BtnSelect.Enabled = ListContacts.SelectedItems.Count > 0
     End Sub
-    Private Sub ListView1_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub ListContacts_KeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.Enter Then
             SelectCurrentContact()
             e.Handled = True
@@ -163,8 +163,8 @@ Public Class FrmContactPicker
         TxtSearch.Focus()
     End Sub
     Private Sub SelectCurrentContact()
-        If ListView1.SelectedItems.Count > 0 Then
-            selectedContact = DirectCast(ListView1.SelectedItems(0).Tag, Contact)
+        If ListContacts.SelectedItems.Count > 0 Then
+            selectedContact = DirectCast(ListContacts.SelectedItems(0).Tag, Contact)
             Me.DialogResult = DialogResult.OK
             Me.Close()
         End If
@@ -178,7 +178,7 @@ Public Class FrmContactPicker
             ' Escape goes through the cancel path so selectedContact is cleared before closing.
             BtnCancel_Click(Nothing, Nothing)
             Return True
-        ElseIf keyData = Keys.Enter AndAlso ListView1.SelectedItems.Count > 0 Then
+        ElseIf keyData = Keys.Enter AndAlso ListContacts.SelectedItems.Count > 0 Then
             SelectCurrentContact()
             Return True
         ElseIf keyData = Keys.F3 OrElse keyData = (Keys.F Or Keys.Control) Then
@@ -221,7 +221,7 @@ Public Class FrmContactPicker
         End Using
     End Function
 
-    Private Sub ListView1_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles ListView1.SelectedIndexChanged
+    Private Sub ListContacts_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles ListContacts.SelectedIndexChanged
 
     End Sub
 End Class

@@ -66,11 +66,11 @@ Public Class ContactsTests
 
         Ui.Post(Sub() SyvoNia.FrmContactPicker.ShowContactPicker())
         Dim picker = Ui.WaitForForm(Of SyvoNia.FrmContactPicker)()
-        Assert.Equal(left, Ui.Run(Function() Rows(picker.ListView1)))
+        Assert.Equal(left, Ui.Run(Function() Rows(picker.ListContacts)))
         ' The search reads Bob's empty Email, which must not be null.
         Assert.Equal("Cy Dunn", Ui.Run(Function()
                                            picker.TxtSearch.Text = "@"
-                                           Return Rows(picker.ListView1).Split(","c)(0)
+                                           Return Rows(picker.ListContacts).Split(","c)(0)
                                        End Function))
         Ui.Run(Sub() picker.BtnCancel.PerformClick())
     End Sub

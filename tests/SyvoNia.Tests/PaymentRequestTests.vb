@@ -32,7 +32,7 @@ Public Class PaymentRequestTests
                End Sub)
         Ui.Post(Sub() Forms.FrmPaymentRequest.BtnPickContact.PerformClick())
         Dim picker = Ui.WaitForForm(Of FrmContactPicker)()
-        Ui.WaitFor(Function() picker.ListView1.SelectedItems.Count = 1)
+        Ui.WaitFor(Function() picker.ListContacts.SelectedItems.Count = 1)
         Ui.Run(Sub() picker.BtnSelect.PerformClick())
         Ui.WaitFor(Function() Forms.FrmPaymentRequest.TxtName.Text = "Sara Ali" AndAlso Forms.FrmPaymentRequest.TxtPhone.Text = "5550101" AndAlso
                        Forms.FrmPaymentRequest.TxtEmail.Text = "sara@example.com")

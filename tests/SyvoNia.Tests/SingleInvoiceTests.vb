@@ -70,7 +70,7 @@ Public Class SingleInvoiceTests
                    Forms.FrmSingleInvoice.TxtName.Text = "ali"
                End Sub)
         Dim picker = Open(Of FrmContactPicker)(Function() Forms.FrmSingleInvoice.BtnPickContact)
-        Ui.WaitFor(Function() picker.ListView1.Items.Count = 1)
+        Ui.WaitFor(Function() picker.ListContacts.Items.Count = 1)
         Ui.Run(Sub() picker.BtnSelect.PerformClick())
         Ui.WaitFor(Function() Forms.FrmSingleInvoice.TxtName.Text = "Alice Martin")
         Ui.Run(Sub()
@@ -143,15 +143,15 @@ Public Class SingleInvoiceTests
     Public Sub ThePickerSearchesPicksWithEnterOrDoubleClickAndEscapeLeavesTheFields()
         OpenNewInvoice()
         Dim picker = Open(Of FrmContactPicker)(Function() Forms.FrmSingleInvoice.BtnPickContact)
-        Ui.WaitFor(Function() picker.ListView1.Items.Count = 4)
+        Ui.WaitFor(Function() picker.ListContacts.Items.Count = 4)
         Ui.Run(Sub()
                    ' The search ignores case and looks at email and mobile too, where a contact has them.
                    picker.TxtSearch.Text = "EXAMPLE.ORG"
                    Assert.Equal("Found 2 contact(s)", picker.LblStatus.Text)
                    picker.TxtSearch.Text = "5552"
-                   Assert.Equal({"Bob Stone"}, picker.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+                   Assert.Equal({"Bob Stone"}, picker.ListContacts.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
                    picker.TxtSearch.Text = "nobody"
-                   Assert.Equal(0, picker.ListView1.Items.Count)
+                   Assert.Equal(0, picker.ListContacts.Items.Count)
                    picker.TxtSearch.Text = "bob"
                    Ui.Raise(picker, "ProcessDialogKey", Keys.Enter)
                End Sub)
@@ -159,15 +159,15 @@ Public Class SingleInvoiceTests
 
         ' The name typed so far is the picker's first search; Escape closes it and changes nothing.
         picker = Open(Of FrmContactPicker)(Function() Forms.FrmSingleInvoice.BtnPickContact)
-        Ui.WaitFor(Function() picker.ListView1.Items.Count = 1)
+        Ui.WaitFor(Function() picker.ListContacts.Items.Count = 1)
         Ui.Run(Sub() Ui.Raise(picker, "ProcessDialogKey", Keys.Escape))
         Ui.WaitFor(Function() Not picker.Visible)
         Assert.Equal({"Bob Stone", "55520002"}, Ui.Run(Function() {Forms.FrmSingleInvoice.TxtName.Text, Forms.FrmSingleInvoice.TxtPhone.Text}))
 
         Ui.Run(Sub() Forms.FrmSingleInvoice.TxtName.Text = "carol")
         picker = Open(Of FrmContactPicker)(Function() Forms.FrmSingleInvoice.BtnPickContact)
-        Ui.WaitFor(Function() picker.ListView1.Items.Count = 1)
-        Ui.Run(Sub() Ui.Raise(picker.ListView1, "OnDoubleClick", EventArgs.Empty))
+        Ui.WaitFor(Function() picker.ListContacts.Items.Count = 1)
+        Ui.Run(Sub() Ui.Raise(picker.ListContacts, "OnDoubleClick", EventArgs.Empty))
         Ui.WaitFor(Function() Forms.FrmSingleInvoice.TxtName.Text = "Carol King" AndAlso Forms.FrmSingleInvoice.TxtPhone.Text = "55530003")
     End Sub
 
