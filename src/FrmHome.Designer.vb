@@ -52,7 +52,7 @@ Partial Class FrmHome
         Me.BtnViewContacts = New System.Windows.Forms.Button()
         Me.BtnViewReports = New System.Windows.Forms.Button()
         Me.PanelRecentActivity = New System.Windows.Forms.Panel()
-        Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
+        Me.FlowRecentActivity = New System.Windows.Forms.FlowLayoutPanel()
         Me.LblRecentActivityTitle = New System.Windows.Forms.Label()
         Me.PanelWelcome.SuspendLayout()
         CType(Me.PictureBoxProfile, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -395,20 +395,20 @@ Partial Class FrmHome
         'PanelRecentActivity
         '
         Me.PanelRecentActivity.BackColor = System.Drawing.Color.FromArgb(CType(CType(24, Byte), Integer), CType(CType(30, Byte), Integer), CType(CType(54, Byte), Integer))
-        Me.PanelRecentActivity.Controls.Add(Me.FlowLayoutPanel1)
+        Me.PanelRecentActivity.Controls.Add(Me.FlowRecentActivity)
         Me.PanelRecentActivity.Controls.Add(Me.LblRecentActivityTitle)
         Me.PanelRecentActivity.Location = New System.Drawing.Point(435, 225)
         Me.PanelRecentActivity.Name = "PanelRecentActivity"
         Me.PanelRecentActivity.Size = New System.Drawing.Size(404, 260)
         Me.PanelRecentActivity.TabIndex = 3
         '
-        'FlowLayoutPanel1
+        'FlowRecentActivity
         '
-        Me.FlowLayoutPanel1.AutoScroll = True
-        Me.FlowLayoutPanel1.Location = New System.Drawing.Point(7, 41)
-        Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
-        Me.FlowLayoutPanel1.Size = New System.Drawing.Size(391, 209)
-        Me.FlowLayoutPanel1.TabIndex = 1
+        Me.FlowRecentActivity.AutoScroll = True
+        Me.FlowRecentActivity.Location = New System.Drawing.Point(7, 41)
+        Me.FlowRecentActivity.Name = "FlowRecentActivity"
+        Me.FlowRecentActivity.Size = New System.Drawing.Size(391, 209)
+        Me.FlowRecentActivity.TabIndex = 1
         '
         'LblRecentActivityTitle
         '
@@ -480,5 +480,5 @@ Partial Class FrmHome
     Friend WithEvents LblPendingPaymentsValue As Label
     Friend WithEvents LblPendingPaymentsTitle As Label
     Friend WithEvents PictureBoxPending As PictureBox
-    Friend WithEvents FlowLayoutPanel1 As FlowLayoutPanel
+    Friend WithEvents FlowRecentActivity As FlowLayoutPanel
 End Class

@@ -236,7 +236,7 @@ Public Class FrmHome
             loadingItem.LblDescription.Text = "Loading recent transactions..."
             loadingItem.lblTime.Text = ""
             loadingItem.lblAmount.Text = ""
-            FlowLayoutPanel1.Controls.Add(loadingItem)
+            FlowRecentActivity.Controls.Add(loadingItem)
 
             ' The request runs on its own background thread, and all control updates go back
             ' through Invoke; an error goes through BeginInvoke, which does not wait on a form
@@ -268,9 +268,9 @@ Public Class FrmHome
             ' GetResponse throws WebException for non-success status codes as well as for
             ' connection failures.
             Using response As System.Net.HttpWebResponse = web_req.GetResponse()
-                Using postreqreader As New System.IO.StreamReader(response.GetResponseStream())
+                Using reader As New System.IO.StreamReader(response.GetResponseStream())
 
-                    Dim responseText = postreqreader.ReadToEnd()
+                    Dim responseText = reader.ReadToEnd()
 
                     Dim result = Newtonsoft.Json.JsonConvert.DeserializeObject(Of TransactionApiResponse)(responseText)
 
@@ -356,7 +356,7 @@ Public Class FrmHome
                     transactionItem.Tag = transaction
                     transactionItem.Cursor = Cursors.Hand
                     transactionItem.Margin = New Padding(1)
-                    FlowLayoutPanel1.Controls.Add(transactionItem)
+                    FlowRecentActivity.Controls.Add(transactionItem)
                 Next
             Else
                 Dim noDataItem As New UChomeItem()
@@ -365,7 +365,7 @@ Public Class FrmHome
                 noDataItem.lblTime.Text = ""
                 noDataItem.lblAmount.Text = ""
                 noDataItem.LblTitle.ForeColor = Color.FromArgb(150, 156, 172)
-                FlowLayoutPanel1.Controls.Add(noDataItem)
+                FlowRecentActivity.Controls.Add(noDataItem)
             End If
 
         Catch ex As Exception
@@ -415,7 +415,7 @@ Public Class FrmHome
     ''' frees its window handles; the list is refilled every 15 seconds.
     ''' </summary>
     Private Sub ClearTransactionItems()
-        For Each item In FlowLayoutPanel1.Controls.Cast(Of Control)().ToList()
+        For Each item In FlowRecentActivity.Controls.Cast(Of Control)().ToList()
             item.Dispose()
         Next
     End Sub
@@ -429,7 +429,7 @@ Public Class FrmHome
             errorItem.lblTime.Text = ""
             errorItem.lblAmount.Text = ""
             errorItem.LblTitle.ForeColor = Color.FromArgb(220, 53, 69)
-            FlowLayoutPanel1.Controls.Add(errorItem)
+            FlowRecentActivity.Controls.Add(errorItem)
 
             Console.WriteLine($"Transaction Load Error: {errorMessage}")
 

@@ -29,7 +29,7 @@ Public Class DashboardTests
     ''' </summary>
     Private Shared Function OpenDashboard() As FlowLayoutPanel
         SignIn()
-        Return Ui.Run(Function() Forms.FrmHome.FlowLayoutPanel1)
+        Return Ui.Run(Function() Forms.FrmHome.FlowRecentActivity)
     End Function
 
     Private Shared Function Rows(panel As FlowLayoutPanel) As String()
@@ -78,8 +78,8 @@ Public Class DashboardTests
         SyvoNia.config.APIKey = "wrong"
         Ui.Run(Sub() Forms.FrmMain.BtnDashBoard.PerformClick())
         Ui.WaitFor(Function() Forms.FrmHome.LblTotalInvoicesValue.Text = "Error" AndAlso
-                       Forms.FrmHome.FlowLayoutPanel1.Controls.OfType(Of SyvoNia.UChomeItem)().Any(Function(i) i.LblTitle.Text = "Error"))
-        Assert.Equal({"Error|HTTP Error: Unauthorized||"}, Rows(Ui.Run(Function() Forms.FrmHome.FlowLayoutPanel1)))
+                       Forms.FrmHome.FlowRecentActivity.Controls.OfType(Of SyvoNia.UChomeItem)().Any(Function(i) i.LblTitle.Text = "Error"))
+        Assert.Equal({"Error|HTTP Error: Unauthorized||"}, Rows(Ui.Run(Function() Forms.FrmHome.FlowRecentActivity)))
         Assert.Equal({"Error", "Error", "Error"}, Ui.Run(Function() {Forms.FrmHome.LblPendingPaymentsValue.Text, Forms.FrmHome.LblCollectedAmountValue.Text, Forms.FrmHome.LblOverdueInvoicesValue.Text}))
     End Sub
 

@@ -7,7 +7,7 @@ Public Class LoginTests
     Public Sub SignInWithTheSeedAccountOpensTheDashboard()
         SignIn()
         Ui.WaitFor(Function() Forms.FrmHome.LblTotalInvoicesValue.Text = "0" AndAlso
-                       Forms.FrmHome.FlowLayoutPanel1.Controls.OfType(Of SyvoNia.UChomeItem)().Any(Function(i) i.LblTitle.Text = "No Recent Activity"))
+                       Forms.FrmHome.FlowRecentActivity.Controls.OfType(Of SyvoNia.UChomeItem)().Any(Function(i) i.LblTitle.Text = "No Recent Activity"))
         Assert.Equal("Welcome back, Admin!", Ui.Run(Function() Forms.FrmHome.LblWelcomeTitle.Text))
         Assert.False(Ui.Run(Function() Forms.FrmLogin.Visible))
     End Sub

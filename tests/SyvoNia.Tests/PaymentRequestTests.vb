@@ -50,7 +50,7 @@ Public Class PaymentRequestTests
 
         Ui.Run(Sub() Forms.FrmMain.BtnDashBoard.PerformClick())
         Ui.WaitFor(Function() Forms.FrmHome.LblTotalInvoicesValue.Text = "1" AndAlso
-                       Forms.FrmHome.FlowLayoutPanel1.Controls.OfType(Of UChomeItem)().Any(Function(i) i.LblTitle.Text = "Request to Sara Ali"))
+                       Forms.FrmHome.FlowRecentActivity.Controls.OfType(Of UChomeItem)().Any(Function(i) i.LblTitle.Text = "Request to Sara Ali"))
     End Sub
 
     <Fact>
@@ -62,7 +62,7 @@ Public Class PaymentRequestTests
         Ui.Run(Sub() Forms.FrmMain.BtnDashBoard.PerformClick())
         Dim row As TransactionItem = Nothing
         Ui.WaitFor(Function()
-                       row = Forms.FrmHome.FlowLayoutPanel1.Controls.OfType(Of UChomeItem)().Select(Function(i) TryCast(i.Tag, TransactionItem)).
+                       row = Forms.FrmHome.FlowRecentActivity.Controls.OfType(Of UChomeItem)().Select(Function(i) TryCast(i.Tag, TransactionItem)).
                            FirstOrDefault(Function(t) t IsNot Nothing AndAlso t.ReferenceID = 2)
                        Return row IsNot Nothing AndAlso Val(Forms.FrmHome.LblCollectedAmountValue.Text) = 100
                    End Function)

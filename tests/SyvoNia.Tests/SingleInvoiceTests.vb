@@ -92,7 +92,7 @@ Public Class SingleInvoiceTests
         Assert.Equal({"Alice Martin", "Single", "Pending", "210"}, {listed.Name, listed.InvoiceTypeText, listed.Status, listed.CollectAmount.ToString("0")})
 
         Ui.Run(Sub() Forms.FrmMain.BtnDashBoard.PerformClick())
-        Ui.WaitFor(Function() Forms.FrmHome.FlowLayoutPanel1.Controls.OfType(Of UChomeItem)().Any(Function(i) i.LblTitle.Text = "Invoice to Alice Martin"))
+        Ui.WaitFor(Function() Forms.FrmHome.FlowRecentActivity.Controls.OfType(Of UChomeItem)().Any(Function(i) i.LblTitle.Text = "Invoice to Alice Martin"))
     End Sub
 
     <Fact>

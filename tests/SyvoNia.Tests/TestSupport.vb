@@ -223,7 +223,7 @@ Friend Module Session
                                    Case TypeOf screen Is SyvoNia.FrmHome
                                        Dim home = DirectCast(screen, SyvoNia.FrmHome)
                                        Return home.LblTotalInvoicesValue.Text <> "..." AndAlso
-                                           home.FlowLayoutPanel1.Controls.OfType(Of SyvoNia.UChomeItem)().All(Function(i) i.LblTitle.Text <> "Loading...")
+                                           home.FlowRecentActivity.Controls.OfType(Of SyvoNia.UChomeItem)().All(Function(i) i.LblTitle.Text <> "Loading...")
                                    Case TypeOf screen Is SyvoNia.FrmInvoices
                                        Return DirectCast(screen, SyvoNia.FrmInvoices).LblTotalRecords.Text <> "Loading..."
                                    Case TypeOf screen Is SyvoNia.FrmPaymentRequests
