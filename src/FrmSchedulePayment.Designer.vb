@@ -31,13 +31,13 @@ Partial Class FrmSchedulePayment
         Me.LblTotalAmount = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.DataGridSchedule = New System.Windows.Forms.DataGridView()
         Me.BtnOK = New System.Windows.Forms.Button()
         Me.BtnCancel = New System.Windows.Forms.Button()
         Me.LblValidation = New System.Windows.Forms.Label()
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
-        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataGridSchedule, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'GroupBox1
@@ -99,7 +99,7 @@ Partial Class FrmSchedulePayment
         'GroupBox2
         '
         Me.GroupBox2.BackColor = System.Drawing.Color.White
-        Me.GroupBox2.Controls.Add(Me.DataGridView1)
+        Me.GroupBox2.Controls.Add(Me.DataGridSchedule)
         Me.GroupBox2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.GroupBox2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(51, Byte), Integer), CType(CType(58, Byte), Integer), CType(CType(83, Byte), Integer))
         Me.GroupBox2.Location = New System.Drawing.Point(20, 120)
@@ -109,13 +109,13 @@ Partial Class FrmSchedulePayment
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Payment Schedule"
         '
-        'DataGridView1
+        'DataGridSchedule
         '
         DataGridViewCellStyle3.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.DataGridView1.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle3
-        Me.DataGridView1.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(172, Byte), Integer), CType(CType(177, Byte), Integer), CType(CType(196, Byte), Integer))
-        Me.DataGridView1.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.DataGridView1.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
+        Me.DataGridSchedule.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle3
+        Me.DataGridSchedule.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(172, Byte), Integer), CType(CType(177, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.DataGridSchedule.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.DataGridSchedule.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
         DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle1.BackColor = System.Drawing.Color.FromArgb(CType(CType(51, Byte), Integer), CType(CType(58, Byte), Integer), CType(CType(83, Byte), Integer))
         DataGridViewCellStyle1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -123,16 +123,16 @@ Partial Class FrmSchedulePayment
         DataGridViewCellStyle1.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle1.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.DataGridView1.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
-        Me.DataGridView1.ColumnHeadersHeight = 30
-        Me.DataGridView1.EnableHeadersVisualStyles = False
-        Me.DataGridView1.Location = New System.Drawing.Point(20, 30)
-        Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridSchedule.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
+        Me.DataGridSchedule.ColumnHeadersHeight = 30
+        Me.DataGridSchedule.EnableHeadersVisualStyles = False
+        Me.DataGridSchedule.Location = New System.Drawing.Point(20, 30)
+        Me.DataGridSchedule.Name = "DataGridSchedule"
         DataGridViewCellStyle2.ForeColor = System.Drawing.Color.Black
-        Me.DataGridView1.RowsDefaultCellStyle = DataGridViewCellStyle2
-        Me.DataGridView1.RowTemplate.Height = 25
-        Me.DataGridView1.Size = New System.Drawing.Size(560, 250)
-        Me.DataGridView1.TabIndex = 0
+        Me.DataGridSchedule.RowsDefaultCellStyle = DataGridViewCellStyle2
+        Me.DataGridSchedule.RowTemplate.Height = 25
+        Me.DataGridSchedule.Size = New System.Drawing.Size(560, 250)
+        Me.DataGridSchedule.TabIndex = 0
         '
         'BtnOK
         '
@@ -191,7 +191,7 @@ Partial Class FrmSchedulePayment
         Me.Text = "Payment Schedule Configuration"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox2.ResumeLayout(False)
-        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DataGridSchedule, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub
@@ -200,7 +200,7 @@ Partial Class FrmSchedulePayment
     Friend WithEvents LblTotalAmount As Label
     Friend WithEvents Label1 As Label
     Friend WithEvents GroupBox2 As GroupBox
-    Friend WithEvents DataGridView1 As DataGridView
+    Friend WithEvents DataGridSchedule As DataGridView
     Friend WithEvents BtnOK As Button
     Friend WithEvents BtnCancel As Button
     Friend WithEvents LblValidation As Label

@@ -59,13 +59,13 @@ Public Class FrmSchedulePayment
         scheduleTable.Columns.Add("PaymentDate", GetType(Date))
         scheduleTable.Columns.Add("Amount", GetType(Decimal))
 
-        DataGridView1.DataSource = scheduleTable
+        DataGridSchedule.DataSource = scheduleTable
         FormatDataGridView()
         SetupDateTimePicker()
     End Sub
 
     Private Sub FormatDataGridView()
-        With DataGridView1
+        With DataGridSchedule
             .AutoGenerateColumns = False
             .AllowUserToAddRows = True
             .AllowUserToDeleteRows = True
@@ -109,7 +109,7 @@ Public Class FrmSchedulePayment
         datePicker.Visible = False
         ' The picker is a child of the grid because GetCellDisplayRectangle returns grid client
         ' coordinates.
-        DataGridView1.Controls.Add(datePicker)
+        DataGridSchedule.Controls.Add(datePicker)
 
         ' Handle date picker events
         AddHandler datePicker.ValueChanged, AddressOf DateTimePicker_ValueChanged
@@ -119,12 +119,12 @@ Public Class FrmSchedulePayment
 
     Private Sub SetupEventHandlers()
         ' DataGridView events
-        AddHandler DataGridView1.CellClick, AddressOf DataGridView1_CellClick
-        AddHandler DataGridView1.CellValueChanged, AddressOf DataGridView1_CellValueChanged
-        AddHandler DataGridView1.CellEndEdit, AddressOf DataGridView1_CellEndEdit
+        AddHandler DataGridSchedule.CellClick, AddressOf DataGridSchedule_CellClick
+        AddHandler DataGridSchedule.CellValueChanged, AddressOf DataGridSchedule_CellValueChanged
+        AddHandler DataGridSchedule.CellEndEdit, AddressOf DataGridSchedule_CellEndEdit
         ' The picker does not follow the cell when the grid scrolls, so Scroll hides it.
-        AddHandler DataGridView1.Scroll, AddressOf DataGridView1_Scroll
-        AddHandler DataGridView1.CellValidating, AddressOf DataGridView1_CellValidating
+        AddHandler DataGridSchedule.Scroll, AddressOf DataGridSchedule_Scroll
+        AddHandler DataGridSchedule.CellValidating, AddressOf DataGridSchedule_CellValidating
 
         ' Button events
         AddHandler BtnOK.Click, AddressOf BtnOK_Click
@@ -150,7 +150,7 @@ Public Class FrmSchedulePayment
         End If
     End Sub
 
-    Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub DataGridSchedule_CellClick(sender As Object, e As DataGridViewCellEventArgs)
         ' Column 0 must stay the date column; FormatDataGridView adds it first.
         If e.RowIndex >= 0 AndAlso e.ColumnIndex = 0 Then
             ' Date column clicked - show date picker in place
@@ -163,7 +163,7 @@ Public Class FrmSchedulePayment
     ''' over the cell rather than embedded in it.
     ''' </summary>
     Private Sub ShowDateTimePicker(rowIndex As Integer, columnIndex As Integer)
-        Dim rect As Rectangle = DataGridView1.GetCellDisplayRectangle(columnIndex, rowIndex, True)
+        Dim rect As Rectangle = DataGridSchedule.GetCellDisplayRectangle(columnIndex, rowIndex, True)
         datePicker.Size = rect.Size
         datePicker.Location = rect.Location
 
@@ -171,7 +171,7 @@ Public Class FrmSchedulePayment
         datePicker.Tag = Nothing
 
         ' Set current value if exists
-        Dim currentValue = DataGridView1.Rows(rowIndex).Cells(columnIndex).Value
+        Dim currentValue = DataGridSchedule.Rows(rowIndex).Cells(columnIndex).Value
         If currentValue IsNot Nothing AndAlso Not IsDBNull(currentValue) Then
             datePicker.Value = Convert.ToDateTime(currentValue)
         Else
@@ -194,28 +194,28 @@ Public Class FrmSchedulePayment
             Dim pos As Point = CType(datePicker.Tag, Point)
             ' Writing through the grid raises CellValueChanged, so the running total refreshes on
             ' every date change.
-            DataGridView1.Rows(pos.Y).Cells(pos.X).Value = datePicker.Value
+            DataGridSchedule.Rows(pos.Y).Cells(pos.X).Value = datePicker.Value
         End If
     End Sub
 
     Private Sub DateTimePicker_Leave(sender As Object, e As EventArgs)
         datePicker.Visible = False
-        DataGridView1.Focus()
+        DataGridSchedule.Focus()
     End Sub
 
     Private Sub DateTimePicker_KeyPress(sender As Object, e As KeyPressEventArgs)
         If e.KeyChar = Convert.ToChar(Keys.Return) Or e.KeyChar = Convert.ToChar(Keys.Tab) Then
             datePicker.Visible = False
-            DataGridView1.Focus()
+            DataGridSchedule.Focus()
         End If
     End Sub
 
-    Private Sub DataGridView1_Scroll(sender As Object, e As ScrollEventArgs)
+    Private Sub DataGridSchedule_Scroll(sender As Object, e As ScrollEventArgs)
         ' Hide date picker when scrolling
         datePicker.Visible = False
     End Sub
 
-    Private Sub DataGridView1_CellValidating(sender As Object, e As DataGridViewCellValidatingEventArgs)
+    Private Sub DataGridSchedule_CellValidating(sender As Object, e As DataGridViewCellValidatingEventArgs)
         If e.ColumnIndex = 1 Then ' Validate amount column
             Dim value As Decimal
             ' A blank cell is accepted. value then stays 0, so the negative check passes. A cell
@@ -230,13 +230,13 @@ Public Class FrmSchedulePayment
         End If
     End Sub
 
-    Private Sub DataGridView1_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub DataGridSchedule_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs)
         If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
             CalculateScheduleTotal()
         End If
     End Sub
 
-    Private Sub DataGridView1_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub DataGridSchedule_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs)
         CalculateScheduleTotal()
     End Sub
 
@@ -244,7 +244,7 @@ Public Class FrmSchedulePayment
         Try
             Dim total As Decimal = 0
 
-            For Each row As DataGridViewRow In DataGridView1.Rows
+            For Each row As DataGridViewRow In DataGridSchedule.Rows
                 If Not row.IsNewRow AndAlso row.Cells("Amount").Value IsNot Nothing Then
                     Dim value As Decimal = 0
                     ' A DBNull cell gives an empty string here, which fails to parse and adds
@@ -295,7 +295,7 @@ Public Class FrmSchedulePayment
         Dim totalScheduleAmount As Decimal = 0
 
         ' Count and validate all rows
-        For Each row As DataGridViewRow In DataGridView1.Rows
+        For Each row As DataGridViewRow In DataGridSchedule.Rows
             If Not row.IsNewRow Then
                 Dim hasDate = row.Cells("PaymentDate").Value IsNot Nothing AndAlso Not IsDBNull(row.Cells("PaymentDate").Value)
                 Dim hasAmount = row.Cells("Amount").Value IsNot Nothing AndAlso Not IsDBNull(row.Cells("Amount").Value)
@@ -342,7 +342,7 @@ Public Class FrmSchedulePayment
         Dim dateList As New List(Of Date)
         ' All rows with a date are checked, including zero-amount rows. Only the day part is
         ' compared, so the time of day does not matter.
-        For Each row As DataGridViewRow In DataGridView1.Rows
+        For Each row As DataGridViewRow In DataGridSchedule.Rows
             If Not row.IsNewRow Then
                 Dim dateValue = row.Cells("PaymentDate").Value
                 If dateValue IsNot Nothing AndAlso Not IsDBNull(dateValue) Then
@@ -370,7 +370,7 @@ Public Class FrmSchedulePayment
         If keyData = Keys.Escape Then
             If datePicker.Visible Then
                 datePicker.Visible = False
-                DataGridView1.Focus()
+                DataGridSchedule.Focus()
                 Return True
             End If
         End If

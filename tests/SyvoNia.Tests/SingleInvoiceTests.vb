@@ -53,7 +53,7 @@ Public Class SingleInvoiceTests
     ''' </summary>
     Private Shared Sub SetRows(plan As FrmSchedulePayment, ParamArray cells As Object())
         For i = 0 To cells.Length - 1
-            plan.DataGridView1.Rows(i \ 2).Cells(If(i Mod 2 = 0, "PaymentDate", "Amount")).Value = cells(i)
+            plan.DataGridSchedule.Rows(i \ 2).Cells(If(i Mod 2 = 0, "PaymentDate", "Amount")).Value = cells(i)
         Next
     End Sub
 
@@ -237,8 +237,8 @@ Public Class SingleInvoiceTests
                End Sub)
         ' Leaving an amount cell as it is validates the text it shows, "QAR 100.00".
         Dim leaving = Ui.Run(Function() CType(Activator.CreateInstance(GetType(DataGridViewCellValidatingEventArgs), BindingFlags.NonPublic Or BindingFlags.Instance,
-                                                                       Nothing, {1, 0, plan.DataGridView1.Rows(0).Cells("Amount").FormattedValue}, Nothing), DataGridViewCellValidatingEventArgs))
-        Ui.Post(Sub() Ui.Raise(plan.DataGridView1, "OnCellValidating", leaving))
+                                                                       Nothing, {1, 0, plan.DataGridSchedule.Rows(0).Cells("Amount").FormattedValue}, Nothing), DataGridViewCellValidatingEventArgs))
+        Ui.Post(Sub() Ui.Raise(plan.DataGridSchedule, "OnCellValidating", leaving))
         Assert.False(Ui.MessageBoxOpen())
         Assert.False(leaving.Cancel)
         For Each refusal In {({today.AddDays(-1), 100D, today.AddDays(20), 200D}, "Payment date in row 1 cannot be in the past."),
