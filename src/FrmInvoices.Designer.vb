@@ -27,7 +27,7 @@ Partial Class FrmInvoices
         Dim DataGridViewCellStyle9 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle10 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.PanelFilters = New System.Windows.Forms.Panel()
-        Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
+        Me.LinkExportCSV = New System.Windows.Forms.LinkLabel()
         Me.DateTo = New SyvoNia.UsrControlDateTime()
         Me.DateFrom = New SyvoNia.UsrControlDateTime()
         Me.TxtSearch = New SyvoNia.UsrCrtlTextBox()
@@ -52,7 +52,7 @@ Partial Class FrmInvoices
         'PanelFilters
         '
         Me.PanelFilters.BackColor = System.Drawing.Color.FromArgb(CType(CType(46, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(73, Byte), Integer))
-        Me.PanelFilters.Controls.Add(Me.LinkLabel1)
+        Me.PanelFilters.Controls.Add(Me.LinkExportCSV)
         Me.PanelFilters.Controls.Add(Me.DateTo)
         Me.PanelFilters.Controls.Add(Me.DateFrom)
         Me.PanelFilters.Controls.Add(Me.TxtSearch)
@@ -69,17 +69,17 @@ Partial Class FrmInvoices
         Me.PanelFilters.Size = New System.Drawing.Size(854, 130)
         Me.PanelFilters.TabIndex = 0
         '
-        'LinkLabel1
+        'LinkExportCSV
         '
-        Me.LinkLabel1.AutoSize = True
-        Me.LinkLabel1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(15, Byte), Integer), CType(CType(116, Byte), Integer), CType(CType(220, Byte), Integer))
-        Me.LinkLabel1.LinkColor = System.Drawing.Color.FromArgb(CType(CType(15, Byte), Integer), CType(CType(116, Byte), Integer), CType(CType(220, Byte), Integer))
-        Me.LinkLabel1.Location = New System.Drawing.Point(644, 105)
-        Me.LinkLabel1.Name = "LinkLabel1"
-        Me.LinkLabel1.Size = New System.Drawing.Size(76, 13)
-        Me.LinkLabel1.TabIndex = 11
-        Me.LinkLabel1.TabStop = True
-        Me.LinkLabel1.Text = "Export As CSV"
+        Me.LinkExportCSV.AutoSize = True
+        Me.LinkExportCSV.ForeColor = System.Drawing.Color.FromArgb(CType(CType(15, Byte), Integer), CType(CType(116, Byte), Integer), CType(CType(220, Byte), Integer))
+        Me.LinkExportCSV.LinkColor = System.Drawing.Color.FromArgb(CType(CType(15, Byte), Integer), CType(CType(116, Byte), Integer), CType(CType(220, Byte), Integer))
+        Me.LinkExportCSV.Location = New System.Drawing.Point(644, 105)
+        Me.LinkExportCSV.Name = "LinkExportCSV"
+        Me.LinkExportCSV.Size = New System.Drawing.Size(76, 13)
+        Me.LinkExportCSV.TabIndex = 11
+        Me.LinkExportCSV.TabStop = True
+        Me.LinkExportCSV.Text = "Export As CSV"
         '
         'DateTo
         '
@@ -324,7 +324,7 @@ Partial Class FrmInvoices
     Friend WithEvents BtnClearDates As Button
     Friend WithEvents LblTotalRecords As Label
     Friend WithEvents TxtSearch As UsrCrtlTextBox
-    Friend WithEvents LinkLabel1 As LinkLabel
+    Friend WithEvents LinkExportCSV As LinkLabel
     Friend WithEvents DataGridInvoices As DataGridView
     Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
     Friend WithEvents ViewDetailsToolStripMenuItem As ToolStripMenuItem

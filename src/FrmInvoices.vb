@@ -310,7 +310,7 @@ Public Class FrmInvoices
         End If
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+    Private Sub LinkExportCSV_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkExportCSV.LinkClicked
         ExportDataGridToCSV()
     End Sub
 

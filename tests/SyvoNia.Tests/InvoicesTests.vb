@@ -123,7 +123,7 @@ Public Class InvoicesTests
     <Fact>
     Public Sub ExportWritesTheGridToCsv()
         Dim csv = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & ".csv")
-        Ui.Post(Sub() Ui.Raise(Forms.FrmInvoices.LinkLabel1, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Forms.FrmInvoices.LinkLabel1.Links(0))))
+        Ui.Post(Sub() Ui.Raise(Forms.FrmInvoices.LinkExportCSV, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Forms.FrmInvoices.LinkExportCSV.Links(0))))
         Dim dialog As Form = Nothing
         Ui.WaitFor(Function()
                        dialog = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "DialogForm")
