@@ -305,7 +305,6 @@ Public Class FrmInvoices
 
     Private Sub ResendInvoiceToolStripMenuItem_Click(sender As Object, e As EventArgs)
         If DataGridInvoices.SelectedRows.Count > 0 Then
-            Dim selectedInvoice As InvoiceDetailModel = DirectCast(DataGridInvoices.SelectedRows(0).DataBoundItem, InvoiceDetailModel)
             MessageBox.Show("Resend invoice functionality coming soon!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
