@@ -256,7 +256,7 @@ Public Class FrmHome
 
         Try
 
-            Dim apiUrl As String = $"{config.BaseURL}GetRecentTransactions.ashx?accountid={CurrentUser.UserSequence.ToString}"
+            Dim apiUrl As String = $"{config.BaseURL}GetRecentTransactions.ashx?accountid={CurrentUser.UserSequence}"
 
             Dim web_req As System.Net.HttpWebRequest = System.Net.WebRequest.Create(apiUrl)
             web_req.Method = "GET"
@@ -292,7 +292,7 @@ Public Class FrmHome
             ' message. Without one, the failure happened before any reply.
             If httpEx.Response IsNot Nothing Then
                 Using errorResponse As System.Net.HttpWebResponse = httpEx.Response
-                    errorMessage = $"HTTP Error: {errorResponse.StatusCode.ToString()}"
+                    errorMessage = $"HTTP Error: {errorResponse.StatusCode}"
                 End Using
             End If
 
@@ -334,7 +334,7 @@ Public Class FrmHome
                     If Not String.IsNullOrEmpty(transaction.Description) Then
                         transactionItem.LblDescription.Text = transaction.Description
                     Else
-                        transactionItem.LblDescription.Text = $"{transaction.TransactionType} #{transaction.ReferenceID.ToString}"
+                        transactionItem.LblDescription.Text = $"{transaction.TransactionType} #{transaction.ReferenceID}"
                     End If
 
                     Dim timeToShow As String = transaction.TimeDisplay
@@ -446,9 +446,9 @@ Public Class FrmHome
             If transaction IsNot Nothing Then
                 Dim url As String
                 If transaction.TransactionType = "Invoice" Then
-                    url = $"{config.BaseURL}Invoice.aspx?id={transaction.ReferenceID.ToString()}"
+                    url = $"{config.BaseURL}Invoice.aspx?id={transaction.ReferenceID}"
                 Else
-                    url = $"{config.BaseURL}PaymentRequest.aspx?id={transaction.ReferenceID.ToString()}"
+                    url = $"{config.BaseURL}PaymentRequest.aspx?id={transaction.ReferenceID}"
                 End If
                 Process.Start(url)
             End If
@@ -482,7 +482,7 @@ Public Class FrmHome
             Using client As New HttpClient()
                 client.DefaultRequestHeaders.Add("Authorization", $"Bearer {config.APIKey}")
 
-                Dim response = Await client.GetAsync($"{config.BaseURL}GetStatistics.ashx?accountid={CurrentUser.UserSequence.ToString}")
+                Dim response = Await client.GetAsync($"{config.BaseURL}GetStatistics.ashx?accountid={CurrentUser.UserSequence}")
                 If response.IsSuccessStatusCode Then
                     Dim jsonResponse = Await response.Content.ReadAsStringAsync()
                     Dim apiResult = JsonConvert.DeserializeObject(Of StatisticsApiResponse)(jsonResponse)

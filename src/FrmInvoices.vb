@@ -393,7 +393,7 @@ Public Class FrmInvoices
 
                     ' Build query parameters
                     Dim queryParams As New List(Of String)()
-                    queryParams.Add($"accountid={AccountModule.CurrentUser.UserSequence.ToString()}")
+                    queryParams.Add($"accountid={AccountModule.CurrentUser.UserSequence}")
 
                     ' Add invoice type filter
                     If RadioSingle.Checked Then
