@@ -24,7 +24,7 @@ Partial Class UsrControlDateTime
     Private Sub InitializeComponent()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.LblPlaceHolder = New System.Windows.Forms.Label()
-        Me.DateTimePicker1 = New System.Windows.Forms.DateTimePicker()
+        Me.DatePicker = New System.Windows.Forms.DateTimePicker()
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -32,7 +32,7 @@ Partial Class UsrControlDateTime
         '
         Me.Panel1.BackColor = System.Drawing.Color.FromArgb(CType(CType(46, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(73, Byte), Integer))
         Me.Panel1.Controls.Add(Me.LblPlaceHolder)
-        Me.Panel1.Controls.Add(Me.DateTimePicker1)
+        Me.Panel1.Controls.Add(Me.DatePicker)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel1.Location = New System.Drawing.Point(0, 0)
         Me.Panel1.Name = "Panel1"
@@ -51,15 +51,15 @@ Partial Class UsrControlDateTime
         Me.LblPlaceHolder.Size = New System.Drawing.Size(240, 26)
         Me.LblPlaceHolder.TabIndex = 1
         '
-        'DateTimePicker1
+        'DatePicker
         '
-        Me.DateTimePicker1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.DateTimePicker1.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
-        Me.DateTimePicker1.Location = New System.Drawing.Point(5, 3)
-        Me.DateTimePicker1.Name = "DateTimePicker1"
-        Me.DateTimePicker1.Size = New System.Drawing.Size(240, 23)
-        Me.DateTimePicker1.TabIndex = 0
+        Me.DatePicker.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.DatePicker.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DatePicker.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.DatePicker.Location = New System.Drawing.Point(5, 3)
+        Me.DatePicker.Name = "DatePicker"
+        Me.DatePicker.Size = New System.Drawing.Size(240, 23)
+        Me.DatePicker.TabIndex = 0
         '
         'UsrControlDateTime
         '
@@ -77,5 +77,5 @@ Partial Class UsrControlDateTime
 
     Friend WithEvents Panel1 As Panel
     Friend WithEvents LblPlaceHolder As Label
-    Friend WithEvents DateTimePicker1 As DateTimePicker
+    Friend WithEvents DatePicker As DateTimePicker
 End Class

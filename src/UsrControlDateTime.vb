@@ -21,16 +21,16 @@ Public Class UsrControlDateTime
         Set(value As Date)
             _selectedDate = value
             LblPlaceHolder.Visible = value = Nothing
-            If value <> Nothing Then DateTimePicker1.Value = value
+            If value <> Nothing Then DatePicker.Value = value
         End Set
     End Property
 
-    Private Sub DateTimePicker1_ValueChanged(sender As Object, e As EventArgs) Handles DateTimePicker1.ValueChanged
-        If _selectedDate <> Nothing Then _selectedDate = DateTimePicker1.Value
+    Private Sub DatePicker_ValueChanged(sender As Object, e As EventArgs) Handles DatePicker.ValueChanged
+        If _selectedDate <> Nothing Then _selectedDate = DatePicker.Value
     End Sub
 
     Private Sub LblPlaceHolder_Click(sender As Object, e As EventArgs) Handles LblPlaceHolder.Click
         SelectedDate = Date.Today
-        DateTimePicker1.Focus()
+        DatePicker.Focus()
     End Sub
 End Class

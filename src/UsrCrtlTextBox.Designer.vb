@@ -24,7 +24,7 @@ Partial Class UsrCrtlTextBox
     Private Sub InitializeComponent()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.LblPlaceHolder = New System.Windows.Forms.Label()
-        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.TxtInput = New System.Windows.Forms.TextBox()
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -32,7 +32,7 @@ Partial Class UsrCrtlTextBox
         '
         Me.Panel1.BackColor = System.Drawing.Color.FromArgb(CType(CType(46, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(73, Byte), Integer))
         Me.Panel1.Controls.Add(Me.LblPlaceHolder)
-        Me.Panel1.Controls.Add(Me.TextBox1)
+        Me.Panel1.Controls.Add(Me.TxtInput)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel1.Location = New System.Drawing.Point(0, 0)
         Me.Panel1.Name = "Panel1"
@@ -49,17 +49,17 @@ Partial Class UsrCrtlTextBox
         Me.LblPlaceHolder.Size = New System.Drawing.Size(240, 23)
         Me.LblPlaceHolder.TabIndex = 1
         '
-        'TextBox1
+        'TxtInput
         '
-        Me.TextBox1.BackColor = System.Drawing.Color.FromArgb(CType(CType(46, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(73, Byte), Integer))
-        Me.TextBox1.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.TextBox1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.TextBox1.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TextBox1.ForeColor = System.Drawing.Color.White
-        Me.TextBox1.Location = New System.Drawing.Point(5, 6)
-        Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(240, 18)
-        Me.TextBox1.TabIndex = 0
+        Me.TxtInput.BackColor = System.Drawing.Color.FromArgb(CType(CType(46, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(73, Byte), Integer))
+        Me.TxtInput.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TxtInput.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TxtInput.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TxtInput.ForeColor = System.Drawing.Color.White
+        Me.TxtInput.Location = New System.Drawing.Point(5, 6)
+        Me.TxtInput.Name = "TxtInput"
+        Me.TxtInput.Size = New System.Drawing.Size(240, 18)
+        Me.TxtInput.TabIndex = 0
         '
         'UsrCrtlTextBox
         '
@@ -79,5 +79,5 @@ Partial Class UsrCrtlTextBox
 
     Friend WithEvents Panel1 As Panel
     Friend WithEvents LblPlaceHolder As Label
-    Friend WithEvents TextBox1 As TextBox
+    Friend WithEvents TxtInput As TextBox
 End Class

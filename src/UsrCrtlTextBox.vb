@@ -16,10 +16,10 @@ Public Class UsrCrtlTextBox
 
     Public Property IsPassword As Boolean
         Get
-            Return TextBox1.UseSystemPasswordChar
+            Return TxtInput.UseSystemPasswordChar
         End Get
         Set(value As Boolean)
-            TextBox1.UseSystemPasswordChar = value
+            TxtInput.UseSystemPasswordChar = value
         End Set
     End Property
 
@@ -29,23 +29,23 @@ Public Class UsrCrtlTextBox
     <Browsable(True), DesignerSerializationVisibility(DesignerSerializationVisibility.Visible)>
     Public Overrides Property Text As String
         Get
-            Return TextBox1.Text
+            Return TxtInput.Text
         End Get
         Set(value As String)
-            TextBox1.Text = value
+            TxtInput.Text = value
         End Set
     End Property
 
     Public Shadows Function Focus() As Boolean
-        Return TextBox1.Focus()
+        Return TxtInput.Focus()
     End Function
 
-    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBox1.TextChanged
-        LblPlaceHolder.Visible = TextBox1.Text.Length = 0
+    Private Sub TxtInput_TextChanged(sender As Object, e As EventArgs) Handles TxtInput.TextChanged
+        LblPlaceHolder.Visible = TxtInput.Text.Length = 0
         OnTextChanged(e)
     End Sub
 
     Private Sub LblPlaceHolder_Click(sender As Object, e As EventArgs) Handles LblPlaceHolder.Click
-        TextBox1.Focus()
+        TxtInput.Focus()
     End Sub
 End Class
